@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents ofdMain As Telerik.WinControls.UI.RadOpenFolderDialog
+    Friend WithEvents ttMain As System.Windows.Forms.ToolTip
+    Friend WithEvents mnuMainFile As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuMainExitApp As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuMainHelp As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadCommandBar1 As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement1 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents cbarMainStripMain As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents cbarMainServerStart As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents cbarMainServerConfig As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents mnuMainShowEULA As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadButton1 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents CommandBarSeparator2 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents cbarMainConnectToServer As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents tmrQueryServer As System.Windows.Forms.Timer
+    Friend WithEvents cbarMainInstall As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator3 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents CommandBarSeparator4 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents cbarMainNews As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents cbarMainBackups As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents mnuMainLogs As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuLogsGameServerLogs As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuLogsPALLogs As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem1 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents mnuLogsGameServerFolder As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuMainPALAUpdates As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuJoinDiscord As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuDonate As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenu1 As Telerik.WinControls.UI.RadMenu
+    Friend WithEvents tmrKeepAlive As System.Windows.Forms.Timer
+    Friend WithEvents mnuTools As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuToolsNetworkInfo As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents ctxPlayerList As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents mnuPlayersKick As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuPlayersBan As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadContextMenuManager1 As Telerik.WinControls.UI.RadContextMenuManager
+    Friend WithEvents RadMenuSeparatorItem2 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents mnuPlayersUnBan As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents cbarMainStop As Telerik.WinControls.UI.CommandBarDropDownButton
+    Friend WithEvents mnuServerShutdown As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuServerShutdownMessage As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuServerForceShutdown As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents cbarMainSaveServerState As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents mnuMainDebug As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents tmrPlayerList As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' Controls and layout come from InitializeComponent in the designer partial.
+''' </summary>
+Public Class frmRemoteLogViewer
+
+
+End Class

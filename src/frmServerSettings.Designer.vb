@@ -1,0 +1,212 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class FrmServerSettings
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents RadLabel9 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtPublicIP As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtPublicPort As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtServerOwner As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtServerPassword As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents chkEnableRCON As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents txtServerName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents chkCommunityServer As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents ttMain As ToolTip
+    Friend WithEvents cbarSettings As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement1 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents cbarSettingsStripMain As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents cbarSettingsSave As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents cbarSettingsReload As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents RadLabel101 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel17 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents lblFindSteamID As Label
+    Friend WithEvents btnToggleShowPassword As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel14 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents DocumentContainer1 As Telerik.WinControls.UI.Docking.DocumentContainer
+    Friend WithEvents pvSettings As Telerik.WinControls.UI.RadPageView
+    Friend WithEvents pvpPrimary As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents pvpRCON As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel2 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents CommandBarRowElement2 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents btnToggleShowAdminPassword As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel23 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtAdminPassword As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel16 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtQueryPort As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents spnMaxPlayers As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel24 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnMaxCoOpPlayers As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel25 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtServerDescription As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents CommandBarRowElement3 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents pvpHostingType As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadLabel97 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel12 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel103 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnGameHostTest As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel98 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtGameHostHost As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel99 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtGameHostUsername As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtGameHostPort As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtGameHostPassword As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtGameHostFolder As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel100 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel102 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents rdoHostedOther As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents rdoHostedPingPerfect As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents rdoHostedSelf As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents pvpPlayer As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadLabel17 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel3 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents pvpEnvironment As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents pvpGeneral1 As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents pvpGeneral2 As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents pvpPalaConfig As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents spnPlayerSleepingHPAutoRegenRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel40 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnPlayerHPAutoRegenRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel37 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnPlayerStaminaDecreaseRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel38 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnPlayerStomachDecreaseRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel35 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnPlayerDefenseDamageRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel36 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnPlayerAttackDamageRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel33 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvDaytimeSpeedRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel46 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel5 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents spnEnvSpawnRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel34 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvCaptureRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel31 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvExperienceRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel32 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvNighttimeSpeedRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel18 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel20 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvSleepAutoHPRegenRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel44 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvAutoHPRegenRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel41 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvStaminaDecreaseRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel42 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvStomachDecreaseRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel39 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel47 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents chkGen1PvPDamage As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadPanel6 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents spnGen1DefaultEggHatchTime As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel58 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1MaxPlayersPerGuild As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel59 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1DeleteGuildsAfterHours As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel60 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents chkGen1DeleteGuildsIfNoPlayersOnline As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents spnGen1DroppedItemAliveMaxHours As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel57 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1BasecampWorkerMax As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel53 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1BasecampMax As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel54 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1DroppedItemsMaxUNKO As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel55 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1DroppedItemsMax As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel56 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents chkGen1KeyboardAimAssist As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen1ControllerAimAssist As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen1ActiveUNKO As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen1InvaderEnemy As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen1FriendlyFire As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents spnGen1EnemyDropItemRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel48 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1CollectionObjectRespawnRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel49 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1CollectionObjectHPRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel50 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1CollectionDropRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel51 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnGen1WorkSpeedRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel61 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel62 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel7 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents chkGen2IsMultiplayer As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2DefenseOtherGuildPlayers As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2PlayersRemainInWorldOnLogout As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2AllowSelectStartingLocation As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2FastTravel As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2NonLoginPenalty As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2CanPickUpOtherGuildPenaltyDrops As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2IsPvP As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkGen2UseAuth As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel63 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtGen2BanlistURL As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel12 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadPanel1 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents txtShutdownMessage As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel15 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnShutdownDelayMinutes As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnRestartHours As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents chkKeepAlive As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel11 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents cmbPrimaryDifficulty As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel26 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvBuildObjectDeteriorationRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel45 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvBuildObjectDamageRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel43 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents cmbPrimaryServerRegion As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel64 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents cmbPlayerDeathPenalty As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel52 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvPalDefenseDamageRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel21 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents spnEnvPalAttackDamageRate As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel22 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel27 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtStartupArguments As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel30 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel65 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtInstallFolder As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents btnSetInstallFolder As Telerik.WinControls.UI.RadButton
+    Friend WithEvents ofdSettings As Telerik.WinControls.UI.RadOpenFolderDialog
+    Friend WithEvents spnPALAQueryPlayerListInterval As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel66 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel67 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtServerExecutable As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents chkAutoRestartOnStop As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkPALAClearCacheOnStartup As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkPALAStartMinimized As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkPALAMinimizeServerOnStartup As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents chkCheckForServerUpdatesOnStart As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtDiscordWebhookURL As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtShutdownAbortMessage As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel19 As Telerik.WinControls.UI.RadLabel
+End Class
