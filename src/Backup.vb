@@ -106,7 +106,7 @@ Module Backup
 
         ' Only a completed backup moves the last-backup time, and Write stores it.
         Config.Backup.LastBackup = DateAndTime.Now
-        Write()
+        modConfig.Write()
         Return True
     End Function
 

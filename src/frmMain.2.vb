@@ -20,7 +20,7 @@ Partial Public Class frmMain
 
         CheckForExistingConfig()
         Config.Backup = New Backup_ 'This needs to be here or else we get errors later
-        Read()
+        modConfig.Read()
 
         Telerik.WinControls.ThemeResolutionService.LoadPackageFile(System.Windows.Forms.Application.StartupPath & "\themes\pala.tssp")
         Telerik.WinControls.ThemeResolutionService.ApplicationThemeName = "IXLALIX"
@@ -69,7 +69,7 @@ Partial Public Class frmMain
         tmrPlayerList.Enabled = True
 
         ' If the server is already up at load, the restart interval is counted from now.
-        If IsRunning() Then
+        If modServer.IsRunning() Then
             LastRestartTime = Now
         End If
 
@@ -90,7 +90,7 @@ Partial Public Class frmMain
         Await ServerInfo()
 
         ' The live list replaces the saved one and is written back to storage.
-        GSI.Players = Await GetPlayers()
+        GSI.Players = Await modPlayers.GetPlayers()
         SavePlayers()
 
         DisplayPlayerList()
@@ -142,7 +142,7 @@ Partial Public Class frmMain
     End Function
 
     Private Async Sub RadButton1_Click(sender As Object, e As EventArgs) Handles RadButton1.Click
-        GetPlayers()
+        modPlayers.GetPlayers()
 
         Dim usercount = 1
         Dim playercount As Integer = 1
@@ -166,19 +166,19 @@ Partial Public Class frmMain
             End If
         End If
 
-        If IsRunning() Then
+        If modServer.IsRunning() Then
         Else 'server is not running but it should be
             ' After a manual stop, the server restarts only when both AutoRestartOnStop and
             ' KeepAlive are on.
             If ManualStop = True Then
                 If Config.AutoRestartOnStop = True AndAlso Config.GameHost.KeepAlive Then
-                    Start()
+                    modServer.Start()
                 End If
             ElseIf Config.GameHost.KeepAlive = True Then
                 Dim Result = Await ProcessEventHooks("Server Not Running")
 
                 'keepalive restart
-                Start()
+                modServer.Start()
             End If
         End If
 

@@ -25,6 +25,7 @@ Partial Class frmMain
     End Sub
 
     Private Sub SetUI()
+        UpdateStatusBar()
     End Sub
 
     Private Sub frmMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

@@ -149,7 +149,7 @@ Public Class FrmServerSettings
         txtAdminPassword.PasswordChar = If(txtAdminPassword.PasswordChar = Nothing, "*", Nothing)
     End Sub
 
-    Private Sub spnRestartHours_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub spnRestartHours_ValueChanged(sender As Object, e As EventArgs) Handles spnRestartHours.ValueChanged
         If spnRestartHours.Value > 0 Then chkKeepAlive.Checked = True
     End Sub
 

@@ -30,6 +30,9 @@ Module modConfig
         Public Property CheckForServerUpdateOnStart As Boolean = False
         Public Property DiscordWebHookURL As String = ""
     End Class
+    Friend Enum hostType
+        Local = 0
+    End Enum
     Friend Class GameHost_
         Public Property HostType As Short = 0
         Public Property IP As String = ""

@@ -126,7 +126,7 @@ Module scheduled_events
                 Await BeginShutdownCounter(CInt(delay), shutMes, final10)
             Case "START SERVER"
                 Await ProcessEventCommands(GetEventParams(apt.Description))
-                Start()
+                modServer.Start()
             Case "BACKUP SERVER"
                 Await ProcessEventCommands(GetEventParams(apt.Description))
                 Await Backup.Start()
