@@ -1,0 +1,46 @@
+' Tests run one at a time: the program keeps its settings in module-level state (Config, GSI).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class ConfigTests
+
+    <Fact>
+    Public Sub FirstStartWritesDefaultConfigAndReadsItBack()
+        Dim configFile As String = modUtils.GetAppDataFolder() & "\pal.dat"
+        If File.Exists(configFile) Then File.Delete(configFile)
+
+        Assert.True(modConfig.Read())
+
+        Assert.True(File.Exists(configFile))
+        Assert.Equal("STABLE", modConfig.Config.ServerBuild)
+        Assert.Equal(360, modConfig.Config.Backup.Interval)
+        Assert.Equal(120, modConfig.Config.GameHost.ShutdownDelaySeconds)
+        modConfig.Config.Backup.KeepAmount = 3
+        modConfig.Write()
+        modConfig.Config = New modConfig.Config_()
+        Assert.True(modConfig.Read())
+        Assert.Equal(3, modConfig.Config.Backup.KeepAmount)
+    End Sub
+
+    <Fact>
+    Public Async Function ServerSettingsWrittenComeBackThroughReadINIFile() As Task
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "pala-ini-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "Pal/Saved/Config/WindowsServer"))
+        Dim iniFile As String = Path.Combine(folder, modServer.GSI.ConfigFileName)
+        File.WriteAllText(iniFile, "[/Script/Pal.PalGameWorldSettings]" & vbCrLf & "OptionSettings=(ExpRate=1.5,ServerName=""Old"",FooBar=42)")
+        modConfig.Config.InstallFolder = folder
+
+        Assert.True(modServer.ReadINIFile(""))
+        Assert.Equal(1.5, modServer.GSI.Settings.ExpRate)
+        modServer.GSI.Settings.ServerName = "Fun, Fast"
+        Assert.True(Await modServer.WriteINIFile())
+        modServer.GSI.Settings.ServerName = ""
+        modServer.GSI.Settings.ExpRate = 1
+
+        Assert.True(modServer.ReadINIFile(""))
+        Assert.Equal("Fun Fast", modServer.GSI.Settings.ServerName)
+        Assert.Equal(1.5, modServer.GSI.Settings.ExpRate)
+        Assert.Contains("FooBar=42", File.ReadAllText(iniFile))
+        Directory.Delete(folder, True)
+    End Function
+
+End Class
