@@ -386,6 +386,7 @@ Partial Class FrmServerSettings
         'cbarSettingsSave
         '
         Me.cbarSettingsSave.DisplayName = "Save"
+        Me.cbarSettingsSave.DrawText = True
         Me.cbarSettingsSave.Name = "cbarSettingsSave"
         Me.cbarSettingsSave.Text = "Save"
         Me.cbarSettingsSave.ToolTipText = "Save the settings and write the server config file"
@@ -393,6 +394,7 @@ Partial Class FrmServerSettings
         'cbarSettingsReload
         '
         Me.cbarSettingsReload.DisplayName = "Reload"
+        Me.cbarSettingsReload.DrawText = True
         Me.cbarSettingsReload.Name = "cbarSettingsReload"
         Me.cbarSettingsReload.Text = "Reload"
         Me.cbarSettingsReload.ToolTipText = "Reload the settings from the server config file"

@@ -164,7 +164,7 @@ Module modServer
         Dim Args = $"+force_install_dir ""{serverPath}"" +login anonymous +app_update ""{SteamApp}"" validate +quit"
         InstallProc.StartInfo.FileName = $"{SteamCMDPath}SteamCMD.exe"
         InstallProc.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
-        InstallProc.StartInfo.WorkingDirectory = SteamCMDPath
+        InstallProc.StartInfo.WorkingDirectory = SteamCMDPath.TrimEnd("\"c)
         InstallProc.StartInfo.Arguments = Args
         InstallProc.StartInfo.RedirectStandardOutput = False
         InstallProc.StartInfo.RedirectStandardError = False

@@ -60,7 +60,7 @@ Module modSteamCMD
         Dim _MSIexecProc As ProcessStartInfo = New ProcessStartInfo()
         _MSIexecProc.Arguments = "+quit"
         _MSIexecProc.WorkingDirectory = installFolder
-        _MSIexecProc.FileName = "steamcmd.exe"
+        _MSIexecProc.FileName = installFolder & "\steamcmd.exe"
         ' "+quit" makes it run once and exit. It is not waited on, so True means it was started,
         ' not that it finished.
         Process.Start(_MSIexecProc)

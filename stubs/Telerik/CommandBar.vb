@@ -135,6 +135,16 @@ Namespace Telerik.WinControls.UI
         Public Property BorderColor2 As Color
         Public Property BorderColor3 As Color
         Public Property BorderColor4 As Color
+
+        ''' <summary>Shows the text beside the image.</summary>
+        Public Property DrawText As Boolean
+            Get
+                Return ToolItem.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+            End Get
+            Set(value As Boolean)
+                ToolItem.DisplayStyle = If(value, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Image)
+            End Set
+        End Property
     End Class
 
     ''' <summary>An image-only drop-down button holding menu items.</summary>
