@@ -1,0 +1,102 @@
+''' <summary>
+''' One game-server stand-in, installed and started through the program, for the player and
+''' command jobs.
+''' </summary>
+Public Class ServerFixture
+    Implements IDisposable
+    Public ReadOnly Folder As String
+
+    Public Sub New()
+        Folder = TestServer.NewInstall("Alice,12,76561198000000001" & vbLf & "Carol,77,76561198000000003" & vbLf & "Dave,88,76561198000000004" & vbLf & "Ghost,0,0" & vbLf).Result
+        TestServer.StartServer().Wait()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestServer.StopServer()
+    End Sub
+End Class
+
+Public Class ServerJobsTests
+    Implements IClassFixture(Of ServerFixture)
+    Private ReadOnly Server As ServerFixture
+
+    Public Sub New(fixture As ServerFixture)
+        Server = fixture
+    End Sub
+
+    <Fact>
+    Public Async Function PlayersAreMergedWithTheSavedListAndUserIdZeroIsDropped() As Task
+        ' Bob was seen before and is not connected now.
+        File.WriteAllText(modUtils.GetAppDataFolder() & "\players.json", "[{""Name"":""Bob"",""UserId"":""3054283957"",""SteamId"":""76561198000000002""}]")
+        modPlayers.LoadPlayers()
+
+        Dim players As List(Of modServer.Player_) = Await modPlayers.GetPlayers()
+
+        Assert.True(players.Single(Function(p) p.Name = "Alice").IsOnline)
+        Assert.False(players.Single(Function(p) p.Name = "Bob").IsOnline)
+        Assert.DoesNotContain(players, Function(p) p.Name = "Ghost")
+    End Function
+
+    <Fact>
+    Public Async Function KickDropsThePlayer() As Task
+        Assert.Equal("Kicked: 77", (Await modRcon.KickPlayer("77")).Trim())
+        Assert.DoesNotContain("Carol", Await modRcon.getR("ShowPlayers"))
+    End Function
+
+    <Fact>
+    Public Async Function BanDropsThePlayerAndWritesTheBanlist() As Task
+        Assert.Equal("Baned: 88", (Await modRcon.BanPlayer("88")).Trim())
+        Assert.DoesNotContain("Dave", Await modRcon.getR("ShowPlayers"))
+        Assert.Contains("88", File.ReadAllLines(Path.Combine(Server.Folder, "Pal/Saved/SaveGames/banlist.txt")))
+    End Function
+
+    <Fact>
+    Public Async Function BroadcastArrivesWithQuotesAndBackslashesIntact() As Task
+        ' getR quotes the command for the rcon tool, escaping quotes and a trailing backslash.
+        Assert.True(Await modRcon.SendMessage("say_""hi""_C:\"))
+        Assert.Contains("RCON command: Broadcast say_""hi""_C:\" & vbLf, TestServer.ServerLog(Server.Folder))
+    End Function
+
+    <Fact>
+    Public Async Function SaveWritesTheConnectedPlayersFiles() As Task
+        Assert.Equal("Complete Save", (Await modRcon.SaveServerState()).Trim())
+        Assert.True(File.Exists(modServer.GetServerSaveFolder() & "\players\" & modPlayers.GetPlayerFileName(12)))
+    End Function
+
+    <Fact>
+    Public Async Function ServerInfoReadsNameAndVersion() As Task
+        modServer.GSI.ServerName = ""
+        Assert.NotEqual("", Await modRcon.GetServerInfo())
+        Assert.Equal("Test Server", modServer.GSI.ServerName)
+        Assert.Matches("^v[0-9.]+$", modServer.GSI.ServerVersion)
+    End Function
+End Class
+
+Public Class ShutdownTests
+
+    <Fact>
+    Public Async Function StartBringsTheServerUpAndAZeroSecondCountdownSavesAndStopsIt() As Task
+        Dim folder As String = Await TestServer.NewInstall()
+        Await TestServer.StartServer()
+
+        Assert.True(Await modShutdown.BeginShutdownCounter(0, ""))
+
+        Assert.False(modServer.IsRunning())
+        Assert.Contains("RCON command: Save", TestServer.ServerLog(folder))
+    End Function
+
+    <Fact>
+    Public Async Function ShutdownSendsDoExitWithoutArgumentsAndOneSecondWithOnlyAMessage() As Task
+        Dim folder As String = Await TestServer.NewInstall()
+        Await TestServer.StartServer()
+        Await modRcon.Shutdown("", "Back soon")
+        TestServer.WaitStopped()
+        Await TestServer.StartServer()
+        Await modRcon.Shutdown()
+
+        Dim log As String = TestServer.ServerLog(folder)
+        Assert.Contains("RCON command: Shutdown 1 Back_soon", log)
+        Assert.Contains("RCON command: DoExit", log)
+        TestServer.WaitStopped()
+    End Function
+End Class
