@@ -131,8 +131,8 @@ Module modRcon
                 Try
                     ' Clearing these keeps values from an earlier message shutdown out of the
                     ' no-message hooks.
-                    RemoveCustomVar("{seconds}")
-                    RemoveCustomVar("{shutdown_message}")
+                    RemoveCustomVar("seconds")
+                    RemoveCustomVar("shutdown_message")
                     Await ProcessEventHooks("Server Manual Shutdown (No Message)")
                     Return Await getR("DoExit")
                 Catch ex As Exception
@@ -140,8 +140,8 @@ Module modRcon
                 End Try
             Else
                 ' The variables are set before the hooks run so the hooks can use them.
-                AddCustomVar("{seconds}", seconds)
-                AddCustomVar("{shutdown_message}", message)
+                AddCustomVar("seconds", seconds)
+                AddCustomVar("shutdown_message", message)
                 Await ProcessEventHooks("Server Manual Shutdown (Message)")
                 ' Seconds default to 1 when only a message is given, and spaces become
                 ' underscores, so ("", "Back soon") sends "Shutdown 1 Back_soon".

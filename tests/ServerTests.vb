@@ -64,6 +64,23 @@ Public Class ServerJobsTests
     End Function
 
     <Fact>
+    Public Sub DueCommandsEventSaysItsMessageAndSkipsALineWithoutEquals()
+        Dim thisMinute As Date = Now.AddSeconds(-Now.Second)
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Clear()
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Add(ScheduleTests.NewEvent(thisMinute, "Commands", "no equals sign here" & vbCrLf & "SAY=event says hi"))
+
+        scheduled_events.CheckForEvent()
+
+        ' Polled without Await: the main form put a Windows Forms context on this thread, and
+        ' nothing pumps its messages here.
+        For i As Integer = 1 To 50
+            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast event_says_hi") Then Return
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.Contains("RCON command: Broadcast event_says_hi", TestServer.ServerLog(Server.Folder))
+    End Sub
+
+    <Fact>
     Public Async Function ServerInfoReadsNameAndVersion() As Task
         modServer.GSI.ServerName = ""
         Assert.NotEqual("", Await modRcon.GetServerInfo())
