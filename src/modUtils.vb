@@ -179,9 +179,13 @@ Module modUtils
 
         ' Loop through the processes and find the one with the desired name
         For Each p As Process In processes
-            If p.ProcessName.ToUpper() = processName Then
-                Return p.Id
-            End If
+            Try
+                If p.ProcessName.ToUpper() = processName Then
+                    Return p.Id
+                End If
+            Catch ex As InvalidOperationException
+                ' The process exited after the listing; Mono reads its name only now.
+            End Try
         Next
 
         Return 0
