@@ -52,7 +52,7 @@ Friend Module TestServer
     ''' <summary>Waits up to ten seconds for the server process to be gone.</summary>
     Friend Sub WaitStopped()
         For i As Integer = 1 To 50
-            If Process.GetProcessesByName("PalServer-Win64-Test-Cmd").Length = 0 Then Return
+            If Not modServer.IsRunning() Then Return
             Threading.Thread.Sleep(200)
         Next
     End Sub
