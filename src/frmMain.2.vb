@@ -99,7 +99,7 @@ Partial Public Class frmMain
     Private Async Sub mnuServerShutdown_Click(sender As Object, e As EventArgs) Handles mnuServerShutdown.Click
         If RadMessageBox.Show(Me, "Are you sure you want to shutdown the server?", "Shutdown Server", Windows.Forms.MessageBoxButtons.YesNo, Telerik.WinControls.RadMessageIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         ' ManualStop tells the keep-alive tick this stop was intended, so it only restarts when
-        ' AutoRestartOnStop and KeepAlive are both set.
+        ' AutoRestartOnManualStop and KeepAlive are both set.
         ManualStop = True
         InstantShutdown = True
         FrmShutdown.ShowDialog()
@@ -168,10 +168,10 @@ Partial Public Class frmMain
 
         If modServer.IsRunning() Then
         Else 'server is not running but it should be
-            ' After a manual stop, the server restarts only when both AutoRestartOnStop and
+            ' After a manual stop, the server restarts only when both AutoRestartOnManualStop and
             ' KeepAlive are on.
             If ManualStop = True Then
-                If Config.AutoRestartOnStop = True AndAlso Config.GameHost.KeepAlive Then
+                If Config.AutoRestartOnManualStop = True AndAlso Config.GameHost.KeepAlive Then
                     modServer.Start()
                 End If
             ElseIf Config.GameHost.KeepAlive = True Then

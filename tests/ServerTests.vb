@@ -117,3 +117,32 @@ Public Class ShutdownTests
         TestServer.WaitStopped()
     End Function
 End Class
+
+Public Class KeepAliveTests
+
+    <Fact>
+    Public Async Function AfterAManualStopTheTickStartsTheServerOnlyWithRestartAfterManualStopOn() As Task
+        Await TestServer.NewInstall()
+        Dim tick As Reflection.MethodInfo = GetType(frmMain).GetMethod("tmrKeepAlive_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        modConfig.Config.GameHost.KeepAlive = True
+        modConfig.Config.GameHost.RestartHours = 0
+        modServer.ManualStop = True
+
+        ' Not awaited from here on: the main form puts a Windows Forms context on this thread.
+        Try
+            modConfig.Config.AutoRestartOnManualStop = False
+            tick.Invoke(Global.PAL_Admin.My.MyProject.Forms.frmMain, {Nothing, EventArgs.Empty})
+            Assert.False(modServer.IsRunning())
+
+            modConfig.Config.AutoRestartOnManualStop = True
+            tick.Invoke(Global.PAL_Admin.My.MyProject.Forms.frmMain, {Nothing, EventArgs.Empty})
+            For i As Integer = 1 To 50
+                If modServer.IsRunning() Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.True(modServer.IsRunning())
+        Finally
+            TestServer.StopServer()
+        End Try
+    End Function
+End Class
