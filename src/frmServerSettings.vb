@@ -46,6 +46,15 @@ Public Class FrmServerSettings
             chkPALAMinimizeServerOnStartup.Checked = modConfig.Config.MinimizeServerOnStartup
             chkCheckForServerUpdatesOnStart.Checked = modConfig.Config.CheckForServerUpdateOnStart
             txtDiscordWebhookURL.Text = modConfig.Config.DiscordWebHookURL
+            'Hosting Type
+            rdoHostedSelf.IsChecked = modConfig.Config.GameHost.HostType = hostType.Local
+            rdoHostedPingPerfect.IsChecked = modConfig.Config.GameHost.HostType = hostType.PingPerfect
+            rdoHostedOther.IsChecked = modConfig.Config.GameHost.HostType = hostType.Other
+            txtGameHostHost.Text = modConfig.Config.GameHost.IP
+            txtGameHostPort.Text = modConfig.Config.GameHost.Port
+            txtGameHostUsername.Text = modConfig.Config.GameHost.Username
+            txtGameHostPassword.Text = modConfig.Config.GameHost.Password
+            txtGameHostFolder.Text = modConfig.Config.GameHost.Folder
             'Basic Settings
             txtServerName.Text = modServer.GSI.Settings.ServerName
             txtPublicIP.Text = modServer.GSI.Settings.PublicIP
@@ -182,6 +191,13 @@ Public Class FrmServerSettings
         modConfig.Config.MinimizeServerOnStartup = chkPALAMinimizeServerOnStartup.Checked
         modConfig.Config.CheckForServerUpdateOnStart = chkCheckForServerUpdatesOnStart.Checked
         modConfig.Config.DiscordWebHookURL = txtDiscordWebhookURL.Text
+        'Hosting Type
+        modConfig.Config.GameHost.HostType = If(rdoHostedOther.IsChecked, hostType.Other, If(rdoHostedPingPerfect.IsChecked, hostType.PingPerfect, hostType.Local))
+        modConfig.Config.GameHost.IP = txtGameHostHost.Text
+        modConfig.Config.GameHost.Port = If(txtGameHostPort.Text = "", 0, CInt(txtGameHostPort.Text))
+        modConfig.Config.GameHost.Username = txtGameHostUsername.Text
+        modConfig.Config.GameHost.Password = txtGameHostPassword.Text
+        modConfig.Config.GameHost.Folder = txtGameHostFolder.Text
         'Basic Settings
         modServer.GSI.Settings.ServerName = txtServerName.Text
         modServer.GSI.Settings.PublicIP = txtPublicIP.Text

@@ -32,6 +32,8 @@ Module modConfig
     End Class
     Friend Enum hostType
         Local = 0
+        PingPerfect = 1
+        Other = 2
     End Enum
     Friend Class GameHost_
         Public Property HostType As Short = 0

@@ -43,4 +43,40 @@ Public Class ConfigTests
         Directory.Delete(folder, True)
     End Function
 
+    <Fact>
+    Public Sub HostingTypeSavedByTheSettingsWindowComesBackAfterRead()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "pala-host-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "Pal/Saved/Config/WindowsServer"))
+        modConfig.Config.InstallFolder = folder
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Using settings As New FrmServerSettings()
+            settings.rdoHostedOther.IsChecked = True
+            settings.txtGameHostHost.Text = "127.0.0.1"
+            settings.txtGameHostPort.Text = "8212"
+            settings.txtGameHostUsername.Text = "admin"
+            settings.txtGameHostPassword.Text = "secret"
+            settings.txtGameHostFolder.Text = "/palworld"
+            Assert.True(CType(GetType(FrmServerSettings).GetMethod("SaveSettingsINI", flags).Invoke(settings, Nothing), Task(Of Boolean)).Result)
+        End Using
+        modConfig.Config = New modConfig.Config_()
+
+        Assert.True(modConfig.Read())
+
+        Assert.Equal(CShort(hostType.Other), modConfig.Config.GameHost.HostType)
+        Assert.Equal(8212, modConfig.Config.GameHost.Port)
+        Using settings As New FrmServerSettings()
+            GetType(FrmServerSettings).GetMethod("DisplayConfig", flags).Invoke(settings, Nothing)
+            Assert.True(settings.rdoHostedOther.IsChecked)
+            Assert.False(settings.rdoHostedSelf.IsChecked)
+            Assert.Equal({"127.0.0.1", "8212", "admin", "secret", "/palworld"}, {settings.txtGameHostHost.Text, settings.txtGameHostPort.Text, settings.txtGameHostUsername.Text, settings.txtGameHostPassword.Text, settings.txtGameHostFolder.Text})
+            ' An empty Port box saves as 0, and Self hosted saves as hostType.Local.
+            settings.rdoHostedSelf.IsChecked = True
+            settings.txtGameHostPort.Text = ""
+            GetType(FrmServerSettings).GetMethod("SaveSettingsINI", flags).Invoke(settings, Nothing)
+        End Using
+        Assert.Equal(CShort(hostType.Local), modConfig.Config.GameHost.HostType)
+        Assert.Equal(0, modConfig.Config.GameHost.Port)
+        Directory.Delete(folder, True)
+    End Sub
+
 End Class
