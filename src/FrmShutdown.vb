@@ -13,6 +13,10 @@ Public Class FrmShutdown
         Me.Close()
     End Sub
 
+    Private Sub btnClearShutdownMessage_Click(sender As Object, e As EventArgs) Handles btnClearShutdownMessage.Click
+        txtShutdownReason.Text = ""
+    End Sub
+
     Private Sub FrmShutdown_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         ' A configured zero keeps the default of 60 instead of forcing an instant shutdown.
