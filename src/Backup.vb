@@ -47,8 +47,9 @@ Module Backup
                         If (orderedFiles.Count() - deleteCount) <= Config.Backup.KeepAmount - 1 Then Exit For
 
                         deleteCount += 1
-                        ' Extract date from file name
-                        Dim fileDate As String = fi.Name.Split("_")(1).Replace(".zip", "")
+                        ' Extract date from file name: the stamp follows the last "_", as a server
+                        ' name may hold "_" too.
+                        Dim fileDate As String = fi.Name.Split("_").Last().Replace(".zip", "")
                         ' Every top-level file carrying the same stamp is deleted, the archive
                         ' itself included.
                         Dim searchPattern As String = $"*_{fileDate}*.*"
@@ -76,7 +77,7 @@ Module Backup
                         My.Computer.FileSystem.DeleteDirectory(Config.Backup.OutputPath & "\" & di.Name, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
                         ' Extract date from folder name
-                        Dim fileDate As String = di.Name.Split("_")(1).Replace(".zip", "")
+                        Dim fileDate As String = di.Name.Split("_").Last().Replace(".zip", "")
                         Dim searchPattern As String = $"*_{fileDate}*.*"
                         Directory.GetFiles(Config.Backup.OutputPath, searchPattern, SearchOption.TopDirectoryOnly).ToList().
                             ForEach(Sub(fName) System.IO.File.Delete(fName))
@@ -114,7 +115,7 @@ Module Backup
         Dim dResults As New Dictionary(Of String, String)
         Dim success = True
         ' Removing the colons gives "yyyyMMddHHmmss", a 14-digit stamp with no underscore, which
-        ' old-backup pruning reads back as the second "_" part of the name.
+        ' old-backup pruning reads back as the last "_" part of the name.
         Dim runTime As String = DateTime.Now.ToString("yyyyMMddHH:mm:ss".Replace(":", ""))
         Dim worldFolderSuccess = False
 
@@ -192,6 +193,8 @@ Module Backup
                                            Catch ex As Exception
                                                GameLog($"ERROR: Unable to create backup of: {sourceFolder}", False, Nothing)
                                                LogException(ex)
+                                               ' Passed on so the caller reports the backup as failed.
+                                               Throw
                                            End Try
                                        End Sub)
     End Function

@@ -13,7 +13,8 @@ Public Class FrmInstallFolder
         ofdInstallFolder.MultiSelect = False
 
         ' If the dialog is cancelled, or the same folder is picked again, TextChanged does not
-        ' fire and the status stays blank.
+        ' fire, and the earlier status is put back.
+        Dim folderStatus As String = lblInstallFolderStatus.Text
         lblInstallFolderStatus.Text = ""
 
         'Used for the folder picker dialog
@@ -21,6 +22,7 @@ Public Class FrmInstallFolder
             'Update the given folder location to the selected folder location.
             txtInstallFolder.Text = ofdInstallFolder.FileName
         End If
+        If lblInstallFolderStatus.Text = "" Then lblInstallFolderStatus.Text = folderStatus
 
     End Sub
     Private Function ValidateInstallInfo(filePath As String) As String

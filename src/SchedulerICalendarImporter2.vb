@@ -51,10 +51,10 @@ Public Class SchedulerICalendarImporter2
 
         'NOTES: You should add additional fields like this
         prop = calObject("X-PALA-STATUS")
-        ' Status and background are read back as integer text.
-        appointment.StatusId = CInt(prop.Value)
+        ' Status and background are read back as integer text. A file from elsewhere may lack them.
+        If prop IsNot Nothing Then appointment.StatusId = CInt(prop.Value)
         prop = calObject("X-PALA-BACKGROUND")
-        appointment.BackgroundId = CInt(prop.Value)
+        If prop IsNot Nothing Then appointment.BackgroundId = CInt(prop.Value)
     End Sub
 
     Private Sub AddResourceIds(prop As CalProperty, appointment As IEvent)

@@ -36,6 +36,7 @@ Partial Public Class frmInstall
             Catch ex As Exception
                 RadMessageBox.Show("Unable to create SteamCMD directory, try manually creating the install folder instead.", "Error Creating SteamCMD Folder", MessageBoxButtons.OK, RadMessageIcon.Error)
                 LogException(ex)
+                Exit Sub
             End Try
         End If
 

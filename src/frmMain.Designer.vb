@@ -21,7 +21,7 @@ Partial Class frmMain
     End Sub
 
     Friend Sub UpdateStatusBar()
-        If modServer.GSI.Settings.RconEnabled Then SetStatusBarImage(ssRCON, True)
+        SetStatusBarImage(ssRCON, modServer.GSI.Settings.RconEnabled)
     End Sub
 
     Private Sub SetUI()

@@ -26,9 +26,9 @@ Public Class FrmServerSettings
     End Sub
 
     Private Sub DisplayConfig()
-        ' One Try covers every assignment. If one throws, such as a value the control rejects, all
-        ' the fields after it keep their old contents, and the error goes only to Debug output.
-        Try
+        ' A value that a control rejects, such as one outside a spinner's range, is skipped, and
+        ' the fields after it are still filled.
+        On Error Resume Next
             'Server Settings
             chkKeepAlive.Checked = modConfig.Config.GameHost.KeepAlive
             spnRestartHours.Value = modConfig.Config.GameHost.RestartHours
@@ -63,9 +63,9 @@ Public Class FrmServerSettings
             spnMaxCoOpPlayers.Value = modServer.GSI.Settings.CoopPlayerMaxNum
             spnMaxPlayers.Value = modServer.GSI.Settings.ServerPlayerMaxNum
             txtServerDescription.Text = modServer.GSI.Settings.ServerDescription
-            ' This fills an empty PublicIP from the ipify lookup. txtPublicIP was already set
-            ' above, so the box shows the looked-up address only when DisplayConfig runs again.
+            ' This fills an empty PublicIP from the ipify lookup, and the box shows it.
             If IsNothing(modServer.GSI.Settings.PublicIP) OrElse modServer.GSI.Settings.PublicIP = "" Then modServer.GSI.Settings.PublicIP = modUtils.GetWebData("https://api.ipify.org")
+            txtPublicIP.Text = modServer.GSI.Settings.PublicIP
             cmbPrimaryDifficulty.Text = modServer.GSI.Settings.Difficulty
             cmbPrimaryServerRegion.Text = modServer.GSI.Settings.Region
             chkEnableRCON.Checked = modServer.GSI.Settings.RconEnabled
@@ -101,9 +101,7 @@ Public Class FrmServerSettings
             spnGen1CollectionObjectHPRate.Value = modServer.GSI.Settings.CollectionObjectHpRate
             spnGen1CollectionObjectRespawnRate.Value = modServer.GSI.Settings.CollectionObjectRespawnSpeedRate
             spnGen1EnemyDropItemRate.Value = modServer.GSI.Settings.EnemyDropItemRate
-            ' This checkbox and chkGen2IsPvP both show BIsPvp, so they always load with the same
-            ' state.
-            chkGen1PvPDamage.Checked = modServer.GSI.Settings.BIsPvp
+            chkGen1PvPDamage.Checked = modServer.GSI.Settings.BEnablePlayerToPlayerDamage
             chkGen1FriendlyFire.Checked = modServer.GSI.Settings.BEnableFriendlyFire
             chkGen1InvaderEnemy.Checked = modServer.GSI.Settings.BEnableInvaderEnemy
             chkGen1ActiveUNKO.Checked = modServer.GSI.Settings.BActiveUnko
@@ -130,9 +128,6 @@ Public Class FrmServerSettings
             chkGen2DefenseOtherGuildPlayers.Checked = modServer.GSI.Settings.BEnableDefenseOtherGuildPlayer
             chkGen2UseAuth.Checked = modServer.GSI.Settings.bUseAuth
             txtGen2BanlistURL.Text = modServer.GSI.Settings.BanListURL
-        Catch ex As Exception
-            Debug.WriteLine("DisplayConfig: " & ex.Message)
-        End Try
     End Sub
 
     Private Sub cbarSettingsReload_Click(sender As Object, e As EventArgs) Handles cbarSettingsReload.Click
@@ -241,9 +236,7 @@ Public Class FrmServerSettings
         modServer.GSI.Settings.CollectionObjectHpRate = spnGen1CollectionObjectHPRate.Value
         modServer.GSI.Settings.CollectionObjectRespawnSpeedRate = spnGen1CollectionObjectRespawnRate.Value
         modServer.GSI.Settings.EnemyDropItemRate = spnGen1EnemyDropItemRate.Value
-        ' BIsPvp is also set from chkGen2IsPvP further down. That later line runs last, so the
-        ' Game Mode Tab 2 box decides the saved value and this one has no effect.
-        modServer.GSI.Settings.BIsPvp = chkGen1PvPDamage.Checked
+        modServer.GSI.Settings.BEnablePlayerToPlayerDamage = chkGen1PvPDamage.Checked
         modServer.GSI.Settings.BEnableFriendlyFire = chkGen1FriendlyFire.Checked
         modServer.GSI.Settings.BEnableInvaderEnemy = chkGen1InvaderEnemy.Checked
         modServer.GSI.Settings.BActiveUnko = chkGen1ActiveUNKO.Checked
@@ -304,7 +297,11 @@ Public Class FrmServerSettings
         ' The overlay blocks frm while the INI file is written. It is closed before the message
         ' box so the box is not hidden behind it.
         RadOverlayManager.Show(frm)
-        savesuccess = Await SaveSettingsINI()
+        Try
+            savesuccess = Await SaveSettingsINI()
+        Catch ex As Exception
+            modUtils.GameLog("Error saving Settings: " & ex.Message, False, Nothing)
+        End Try
         RadOverlayManager.Close()
         If savesuccess = True Then
             RadMessageBox.Show("Server config changes successfully saved.  Remember you must stop and restart your server for the changes to take affect.", "Server Config", MessageBoxButtons.OK, RadMessageIcon.Info)

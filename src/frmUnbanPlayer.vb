@@ -21,9 +21,9 @@ Public Class frmUnbanPlayer
             Exit Sub
         End If
         Dim tmpBans As List(Of String) = IO.File.ReadAllLines(Config.InstallFolder & "\Pal\Saved\SaveGames\banlist.txt").ToList
-        ' Only lines exactly equal to the SteamId are dropped. Every other line is written back in
-        ' its original order.
-        tmpBans.RemoveAll(Function(line) line.Equals(steamId))
+        ' Lines whose text before the first space is the SteamId are dropped, as the list shows
+        ' them. Every other line is written back in its original order.
+        tmpBans.RemoveAll(Function(line) line.Split(" "c)(0).Equals(steamId))
         IO.File.WriteAllLines(Config.InstallFolder & "\Pal\Saved\SaveGames\banlist.txt", tmpBans)
         RadMessageBox.Show(Me, $"SteamID: {steamId} has been removed from the banlist.", "UnBan Player", MessageBoxButtons.OK, Telerik.WinControls.RadMessageIcon.Info)
         DisplayBannedPlayers()

@@ -97,15 +97,19 @@ Module modDiscord
         Return True
     End Function
 
-    Public Function SendDiscordEmbed(webhookUrl As String, title As String, description As String, color As Integer) As Task
+    Public Async Function SendDiscordEmbed(webhookUrl As String, title As String, description As String, color As Integer) As Task
         Using webClient As New WebClient()
-            Dim nvc1 As New NameValueCollection
+            Dim nvc1 As New Dictionary(Of String, Object)
             nvc1.Add("title", title)
+            nvc1.Add("description", description)
+            nvc1.Add("color", color)
 
-            Dim nvc2 As New NameValueCollection
-            nvc2.Add("embeds", JsonConvert.SerializeObject(New List(Of NameValueCollection) From {nvc1}))
+            Dim nvc2 As New Dictionary(Of String, Object)
+            nvc2.Add("embeds", New List(Of Dictionary(Of String, Object)) From {nvc1})
 
-            Dim response_ As Byte() = webClient.UploadValues(webhookUrl, "POST", nvc2)
+            ' Posted as a JSON body, like the embed hooks in SendPostRequest.
+            webClient.Headers.Add("Content-Type", "application/json")
+            Dim response_ As Byte() = Await webClient.UploadDataTaskAsync(webhookUrl, "POST", Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(nvc2)))
             Dim result As String = Encoding.UTF8.GetString(response_)
         End Using
     End Function
@@ -186,22 +190,22 @@ Module modDiscord
         For Each event_ As DiscordHook_ In HooksToSend
             If Not event_.Enabled Then Continue For
 
-            ' Work on a copy so the stored hook keeps its placeholders for later events.
-            Dim parsedHook As New DiscordHook_ With {
-                    .id = event_.id,
-                    .Enabled = event_.Enabled,
-                    .EventType = event_.EventType,
-                    .Name = event_.Name,
-                    .Content = ParseHookContent(event_.Content),
-                    .WebHookURL = event_.WebHookURL,
-                    .IsEmbed = event_.IsEmbed
-                }
-
-            ' Add the parsed hook to the list
-            sideRailsToSend.Add(parsedHook)
-
-            ' Step 2: Send the parsed hook
             Try
+                ' Work on a copy so the stored hook keeps its placeholders for later events.
+                Dim parsedHook As New DiscordHook_ With {
+                        .id = event_.id,
+                        .Enabled = event_.Enabled,
+                        .EventType = event_.EventType,
+                        .Name = event_.Name,
+                        .Content = ParseHookContent(event_.Content),
+                        .WebHookURL = event_.WebHookURL,
+                        .IsEmbed = event_.IsEmbed
+                    }
+
+                ' Add the parsed hook to the list
+                sideRailsToSend.Add(parsedHook)
+
+                ' Step 2: Send the parsed hook
                 ' Hooks are sent one after another; one failure does not stop the rest.
                 Await modDiscord.SendPostRequest(parsedHook)
             Catch ex As Exception

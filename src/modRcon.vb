@@ -10,9 +10,9 @@ Module modRcon
         'Instantiate the RCON object
         rconClient = New RCON(IPAddress.Parse("127.0.0.1"), modServer.GSI.Settings.RconPort, modServer.GSI.Settings.AdminPassword)
 
-        'Connect to the game server
-        Await rconClient.ConnectAsync()
         Try
+            'Connect to the game server
+            Await rconClient.ConnectAsync()
             'Send a command and get the response
             Dim response As String = Await rconClient.SendCommandAsync("info")
 
@@ -22,6 +22,8 @@ Module modRcon
             Debug.WriteLine($"Connected to: {serverStatus.Hostname}")
         Catch ex As Exception
             Debug.WriteLine("Error in Test: " & ex.Message)
+        Finally
+            rconClient.Dispose()
         End Try
     End Sub
 
@@ -100,10 +102,11 @@ Module modRcon
             ' Split the response into lines
             Dim lines As List(Of String) = Split(content, vbLf).ToList
             If lines.Count > 2 Then
-                'Remove the first two lines before the player rows
-                lines.RemoveAt(0)
+                'Remove the header line before the player rows
                 lines.RemoveAt(0)
                 For Each line As String In lines
+                    ' The reply ends with a line feed, which leaves an empty last line.
+                    If line = "" Then Continue For
                     ' A row with fewer than three fields throws, which marks the status bar down
                     ' and returns the players parsed so far.
                     Dim Player As String() = line.Split(","c)
@@ -136,7 +139,7 @@ Module modRcon
                     Await ProcessEventHooks("Server Manual Shutdown (No Message)")
                     Return Await getR("DoExit")
                 Catch ex As Exception
-                    Return False
+                    Return ""
                 End Try
             Else
                 ' The variables are set before the hooks run so the hooks can use them.

@@ -254,10 +254,10 @@ Module modServer
                     Try
                         config = line.Split("=")(0).Trim()
                         configUpper = line.Split("=")(0).ToUpper().Trim()
-                        ' Only the text between the first and second "=" is kept as the value. A
-                        ' piece with no "=" throws here, which leaves value empty while config and
-                        ' configUpper are already set.
-                        value = line.Split("=")(1).Trim()
+                        ' Everything after the first "=" is the value, so a password or URL may
+                        ' hold "=". A piece with no "=" throws here, which leaves value empty while
+                        ' config and configUpper are already set.
+                        value = line.Split({"="c}, 2)(1).Trim()
                     Catch ex As Exception
                         GameLog($"Error parsing line: {content}, Error: {ex.Message}")
                     End Try
@@ -265,8 +265,8 @@ Module modServer
                     ' Keys are matched upper-cased, so the mixed spellings WriteINIFile emits,
                     ' such as "PlayerAutoHPRegeneRate" or "bActiveUNKO", still land on the right
                     ' field. A value that fails conversion to the field's type throws to the outer
-                    ' handler. That stops parsing of the remaining settings, yet the function
-                    ' still returns True.
+                    ' handler. That stops parsing of the remaining settings, and the function
+                    ' returns False.
                     Select Case configUpper
                         Case "DIFFICULTY" : GSI.Settings.Difficulty = value 'None
                         Case "DAYTIMESPEEDRATE" : GSI.Settings.DayTimeSpeedRate = value 'Default 1.0
@@ -342,6 +342,7 @@ Module modServer
         Catch ex As Exception
             GameLog($"Error reading Server Config File, Error: {ex.Message}")
             LogException(ex)
+            Return False
         Finally
             CultureInfo.CurrentCulture = currentCulture
         End Try
@@ -434,7 +435,7 @@ Module modServer
         End Try
 
         ' Wait 5 seconds to allow server to start.
-        Thread.Sleep(5000)
+        Await Task.Delay(5000)
 
         'Get Server Info
         Await modRcon.GetServerInfo()

@@ -34,23 +34,23 @@ Module modSteamCMD
 
     Friend Function Install(installFolder As String) As Boolean
         ' Extract the downloaded file.
-        Dim archive As IArchive = ArchiveFactory.Open(Path.GetTempPath() & "\steamcmd.zip")
+        Using archive As IArchive = ArchiveFactory.Open(Path.GetTempPath() & "\steamcmd.zip")
 
-        ' Directory entries are skipped because ExtractFullPath rebuilds folders from the file
-        ' paths. Existing files are overwritten.
-        For Each entry As IArchiveEntry In archive.Entries
-            If Not entry.IsDirectory Then
-                Console.WriteLine(entry.Key)
-                Dim extractionOptions As ExtractionOptions = New ExtractionOptions With {
-                    .ExtractFullPath = True,
-                    .Overwrite = True
-                }
-                entry.WriteToDirectory(installFolder, extractionOptions)
-            End If
-        Next
+            ' Directory entries are skipped because ExtractFullPath rebuilds folders from the file
+            ' paths. Existing files are overwritten.
+            For Each entry As IArchiveEntry In archive.Entries
+                If Not entry.IsDirectory Then
+                    Console.WriteLine(entry.Key)
+                    Dim extractionOptions As ExtractionOptions = New ExtractionOptions With {
+                        .ExtractFullPath = True,
+                        .Overwrite = True
+                    }
+                    entry.WriteToDirectory(installFolder, extractionOptions)
+                End If
+            Next
 
-        ' Releases the zip so it can be replaced by a later download.
-        archive.Dispose()
+            ' Releases the zip so it can be replaced by a later download, also when extraction fails.
+        End Using
 
         If Not File.Exists(installFolder & "\steamcmd.exe") Then
             MsgBox("Unable to locate file " & installFolder & "\steamcmd.exe, please try downloading it again.", MsgBoxStyle.Critical)

@@ -60,7 +60,7 @@ Module modUtils
             ' Frame 1 is the caller of LogException; the Try keeps a failure here from stopping
             ' the rest of the log entry.
             Dim sf As StackFrame = New StackFrame(1)
-            eSummary &= "Method: " & sf.GetMethod().ReflectedType.Name & "." & MethodInfo.GetCurrentMethod().Name & vbCrLf
+            eSummary &= "Method: " & sf.GetMethod().ReflectedType.Name & "." & sf.GetMethod().Name & vbCrLf
         Catch caughtEx As Exception
             'Staying out of the exception handler in case this is what caused the problem to begin with.
         End Try
@@ -131,7 +131,7 @@ Module modUtils
                 Try
                     Directory.CreateDirectory(logFolder)
                 Catch ex As Exception
-                    Debug.WriteLine("Unable to create PALA\logs folder: " & e.Message)
+                    Debug.WriteLine("Unable to create PALA\logs folder: " & ex.Message)
                 End Try
             End If
 
@@ -203,15 +203,17 @@ Module modUtils
             request.Timeout = 3000 ' Set a 3-sec timeout
 
             ' Get the response from the WebRequest
-            Dim response As WebResponse = request.GetResponse()
+            Using response As WebResponse = request.GetResponse()
 
-            ' Get the stream from the response
-            Dim stream As IO.Stream = response.GetResponseStream()
+                ' Get the stream from the response
+                Dim stream As IO.Stream = response.GetResponseStream()
 
-            ' Read the external IP address from the stream
-            Dim reader As IO.StreamReader = New IO.StreamReader(stream)
-            ' Any failure, including the 3-second timeout, leaves the result as "".
-            output = reader.ReadToEnd()
+                ' Read the external IP address from the stream
+                Using reader As IO.StreamReader = New IO.StreamReader(stream)
+                    ' Any failure, including the 3-second timeout, leaves the result as "".
+                    output = reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
             Debug.WriteLine("Error getting public IP address: " & ex.Message)
         End Try
@@ -241,15 +243,15 @@ Module modUtils
         Dim retryCount As Integer = 3
         Dim currentRetry As Integer = 0
 
-        ' At most three attempts, with a one-second pause after each IOException; any other
-        ' exception is passed on at once.
+        ' At most three attempts, with a one-second pause after each failed one but the last, which
+        ' passes its IOException on; any other exception is passed on at once.
         While currentRetry < retryCount
             Try
                 My.Computer.FileSystem.DeleteDirectory(directoryPath, deleteOption)
                 Exit While ' Exit the loop if deletion succeeds
             Catch ex As IO.IOException
                 ' Retry after a short delay
-                If currentRetry < retryCount Then
+                If currentRetry < retryCount - 1 Then
                     currentRetry += 1
                     Threading.Thread.Sleep(1000) ' Wait for 1 second before retrying
                 Else

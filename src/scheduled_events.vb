@@ -52,7 +52,7 @@ Module scheduled_events
             For Each apt As Appointment In sched.Appointments.Where(Function(a As Appointment) a.Dismissed <> True)
                 ' The "g" format has no seconds, so matching is per minute. Nothing here marks an
                 ' event as handled, so how often the caller polls decides how often it runs.
-                Dim strStart As String = apt.StartDateTime.ToString("g")
+                Dim strStart As String = apt.StartDateTime.ToString("g").Replace(". ", ".")
                 Dim strNow As String = Now.ToString("g").Replace(". ", ".")
 
                 'First try to process occurances
@@ -118,7 +118,8 @@ Module scheduled_events
         Select Case sCommand
             Case "STOP SERVER"
                 Dim params = GetEventParams(apt.Description)
-                Dim delay As String = If(params.ContainsKey("SECONDS"), params.Item("SECONDS"), "")
+                ' Without a SECONDS line the server is saved and stopped with no countdown.
+                Dim delay As String = If(params.ContainsKey("SECONDS"), params.Item("SECONDS"), "0")
                 Dim shutMes As String = If(params.ContainsKey("MESSAGE"), params.Item("MESSAGE"), "")
                 Dim final10 As Boolean = If(params.ContainsKey("FINAL10"), params.Item("FINAL10"), False)
                 ' SAY and DHOOK lines in the same description run before the countdown starts.

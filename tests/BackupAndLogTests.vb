@@ -23,14 +23,21 @@ Public Class BackupAndLogTests
         Using archive As IArchive = ArchiveFactory.Open(zipFile)
             Assert.Contains(archive.Entries, Function(entry) entry.Key.Replace("\", "/").EndsWith("SaveGames/world.sav"))
         End Using
+
+        ' Without a save folder there is nothing to back up.
+        Directory.Delete(Path.Combine(folder, "Pal"), True)
+        Assert.False(Await Backup.Start())
     End Function
 
-    <Fact>
-    Public Async Function PruningKeepsTheNewestBackups() As Task
+    <Theory>
+    <InlineData("BackupTest")>
+    <InlineData("Backup_Test")>
+    Public Async Function PruningKeepsTheNewestBackups(serverName As String) As Task
         Dim folder As String = NewSavedFolder()
+        modServer.GSI.Settings.ServerName = serverName
         modConfig.Config.Backup.DeleteOld = True
         For Each stamp As String In {"20260101000001", "20260101000002", "20260101000003"}
-            File.WriteAllText(Path.Combine(folder, "out", $"BackupTest_{stamp}.zip"), stamp)
+            File.WriteAllText(Path.Combine(folder, "out", $"{serverName}_{stamp}.zip"), stamp)
             ' Pruning orders the archives by creation time.
             Await Task.Delay(1100)
         Next
@@ -39,7 +46,7 @@ Public Class BackupAndLogTests
 
         Dim names As String() = Directory.GetFiles(Path.Combine(folder, "out")).Select(Function(f) Path.GetFileName(f)).ToArray()
         Assert.Equal(2, names.Length)
-        Assert.Contains("BackupTest_20260101000003.zip", names)
+        Assert.Contains($"{serverName}_20260101000003.zip", names)
     End Function
 
     <Fact>

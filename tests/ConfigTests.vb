@@ -26,7 +26,7 @@ Public Class ConfigTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "pala-ini-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(folder, "Pal/Saved/Config/WindowsServer"))
         Dim iniFile As String = Path.Combine(folder, modServer.GSI.ConfigFileName)
-        File.WriteAllText(iniFile, "[/Script/Pal.PalGameWorldSettings]" & vbCrLf & "OptionSettings=(ExpRate=1.5,ServerName=""Old"",FooBar=42)")
+        File.WriteAllText(iniFile, "[/Script/Pal.PalGameWorldSettings]" & vbCrLf & "OptionSettings=(ExpRate=1.5,ServerName=""Old"",AdminPassword=""pa=ss"",FooBar=42)")
         modConfig.Config.InstallFolder = folder
 
         Assert.True(modServer.ReadINIFile(""))
@@ -39,6 +39,7 @@ Public Class ConfigTests
         Assert.True(modServer.ReadINIFile(""))
         Assert.Equal("Fun Fast", modServer.GSI.Settings.ServerName)
         Assert.Equal(1.5, modServer.GSI.Settings.ExpRate)
+        Assert.Equal("pa=ss", modServer.GSI.Settings.AdminPassword)
         Assert.Contains("FooBar=42", File.ReadAllText(iniFile))
         Directory.Delete(folder, True)
     End Function
@@ -77,6 +78,30 @@ Public Class ConfigTests
         Assert.Equal(CShort(hostType.Local), modConfig.Config.GameHost.HostType)
         Assert.Equal(0, modConfig.Config.GameHost.Port)
         Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedSaveOnCloseIsReportedAndLiftsTheOverlay()
+        Using settings As New FrmServerSettings()
+            settings.txtGameHostPort.Text = "8212x"
+            TestServer.AnswerMessageBoxes("OK")
+
+            Dim save As Task = CType(GetType(FrmServerSettings).GetMethod("SaveSettingsClosingForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(settings, {settings}), Task)
+
+            Assert.False(save.IsFaulted)
+            Assert.Empty(settings.Controls.OfType(Of System.Windows.Forms.Panel)().Where(Function(panel) panel.Cursor Is System.Windows.Forms.Cursors.WaitCursor))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SettingsWindowFillsTheFieldsAfterAValueItsControlRejects()
+        ' The game writes DeathPenalty=All, which the list cannot select by index.
+        modServer.GSI.Settings = New modServer.Settings_ With {.DeathPenalty = "All", .ExpRate = 1.5, .PublicIP = "127.0.0.1"}
+        Using settings As New FrmServerSettings()
+            GetType(FrmServerSettings).GetMethod("DisplayConfig", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(settings, Nothing)
+
+            Assert.Equal(1.5D, settings.spnEnvExperienceRate.Value)
+        End Using
     End Sub
 
 End Class

@@ -31,5 +31,9 @@ Public Class ScheduleTests
         Assert.Equal(apt.Start, back.Start)
         Assert.Single(back.GetOccurrences(New Date(2026, 12, 9, 4, 0, 0), New Date(2026, 12, 9, 4, 0, 0)))
         Assert.Empty(back.GetOccurrences(New Date(2026, 12, 9, 4, 1, 0), New Date(2026, 12, 9, 4, 1, 0)))
+
+        ' A calendar written elsewhere has no PALA status or background.
+        File.WriteAllText(modUtils.GetAppDataFolder() & "\other.ics", "BEGIN:VCALENDAR" & vbCrLf & "BEGIN:VEVENT" & vbCrLf & "DTSTART:20261201T040000" & vbCrLf & "SUMMARY:Other" & vbCrLf & "RESOURCES:Commands" & vbCrLf & "END:VEVENT" & vbCrLf & "END:VCALENDAR" & vbCrLf)
+        Assert.Equal("Other", scheduled_events.Import(New RadScheduler(), "other.ics").Appointments.Single().Summary)
     End Sub
 End Class

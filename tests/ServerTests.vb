@@ -58,6 +58,21 @@ Public Class ServerJobsTests
     End Function
 
     <Fact>
+    Public Sub UnbanRemovesTheSelectedLineFromTheBanlist()
+        Dim banlist As String = Path.Combine(Server.Folder, "Pal/Saved/SaveGames/banlist.txt")
+        File.WriteAllLines(banlist, {"76561198000000002 Bob", "99"})
+
+        Using unban As New frmUnbanPlayer()
+            unban.Show()
+            unban.lstBannedPlayers.SelectedIndex = 0
+            TestServer.AnswerMessageBoxes("Yes", "OK")
+            unban.btnUnbanPlayer.PerformClick()
+        End Using
+
+        Assert.Equal({"99"}, File.ReadAllLines(banlist))
+    End Sub
+
+    <Fact>
     Public Async Function SaveWritesTheConnectedPlayersFiles() As Task
         Assert.Equal("Complete Save", (Await modRcon.SaveServerState()).Trim())
         Assert.True(File.Exists(modServer.GetServerSaveFolder() & "\players\" & modPlayers.GetPlayerFileName(12)))
@@ -74,10 +89,36 @@ Public Class ServerJobsTests
         ' Polled without Await: the main form put a Windows Forms context on this thread, and
         ' nothing pumps its messages here.
         For i As Integer = 1 To 50
-            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast event_says_hi") Then Return
+            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast event_says_hi") Then Exit For
             Threading.Thread.Sleep(200)
         Next
         Assert.Contains("RCON command: Broadcast event_says_hi", TestServer.ServerLog(Server.Folder))
+
+        ' Under a culture whose short date holds ". ", such as 2026. 12. 15. 23:40.
+        Dim culture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Clear()
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Add(ScheduleTests.NewEvent(Now.AddSeconds(-Now.Second), "Commands", "SAY=dotted date"))
+        Try
+            Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo("hu-HU")
+            scheduled_events.CheckForEvent()
+        Finally
+            Globalization.CultureInfo.CurrentCulture = culture
+        End Try
+        For i As Integer = 1 To 50
+            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast dotted_date") Then Return
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.Contains("RCON command: Broadcast dotted_date", TestServer.ServerLog(Server.Folder))
+    End Sub
+
+    <Fact>
+    Public Sub RconPlayerListKeepsTheFirstPlayerAndShowsRconUp()
+        Dim players As List(Of modServer.Player_) = TestServer.RunHere(Function() modRcon.GetPlayers())
+
+        Assert.Equal("Alice", players.First().Name)
+        Dim main As frmMain = Global.PAL_Admin.My.MyProject.Forms.frmMain
+        ' The light is the green placeholder, not the red one an error sets.
+        Assert.Equal(CType(main.ilMain.Images("GreenLight.png"), Drawing.Bitmap).GetPixel(0, 0), CType(main.ssRCON.Image, Drawing.Bitmap).GetPixel(0, 0))
     End Sub
 
     <Fact>
@@ -98,6 +139,8 @@ Public Class ShutdownTests
 
         Assert.True(Await modShutdown.BeginShutdownCounter(0, ""))
 
+        Console.WriteLine("CTX " & If(Threading.SynchronizationContext.Current Is Nothing, "null", Threading.SynchronizationContext.Current.GetType().Name))
+        Console.WriteLine(TestServer.ServerLog(folder))
         Assert.False(modServer.IsRunning())
         Assert.Contains("RCON command: Save", TestServer.ServerLog(folder))
     End Function
@@ -116,6 +159,35 @@ Public Class ShutdownTests
         Assert.Contains("RCON command: DoExit", log)
         TestServer.WaitStopped()
     End Function
+
+    <Fact>
+    Public Sub AStopServerEventWithoutASecondsLineSavesAndStopsTheServer()
+        ' Installed and started off this thread, whose main form would take the continuations.
+        Dim folder As String = Task.Run(Function() TestServer.NewInstall()).Result
+        Task.Run(Function() TestServer.StartServer()).Wait()
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Clear()
+        Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Add(ScheduleTests.NewEvent(Now.AddSeconds(-Now.Second), "Stop Server", "MESSAGE=Going down"))
+
+        ' The event's continuations run on the thread pool, where no form takes them.
+        System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Dim stopped As Boolean = False
+        Try
+            scheduled_events.CheckForEvent()
+            For i As Integer = 1 To 50
+                stopped = Not modServer.IsRunning()
+                If stopped Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+        Finally
+            System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = True
+            Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Clear()
+            TestServer.StopServer()
+        End Try
+
+        Assert.True(stopped)
+        Assert.Contains("RCON command: Save", TestServer.ServerLog(folder))
+    End Sub
 End Class
 
 Public Class KeepAliveTests

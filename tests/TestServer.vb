@@ -49,6 +49,57 @@ Friend Module TestServer
         WaitStopped()
     End Sub
 
+    ''' <summary>
+    ''' Presses the named button of each message box that opens on this thread, in turn, from a
+    ''' timer that the box's own message loop runs.
+    ''' </summary>
+    Friend Sub AnswerMessageBoxes(ParamArray answers As String())
+        Dim pending As New Queue(Of String)(answers)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                       If Not box.GetType().Name.Contains("MessageBox") Then Continue For
+                                       For Each button As Windows.Forms.Button In box.Controls.OfType(Of Windows.Forms.Button)()
+                                           If button.Text.Replace("&", "") <> pending.Peek() Then Continue For
+                                           pending.Dequeue()
+                                           If pending.Count = 0 Then timer.Dispose()
+                                           button.PerformClick()
+                                           Return
+                                       Next
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Runs an async job with its continuations on this thread, so that the main form they use
+    ''' is this thread's, and returns its result.
+    ''' </summary>
+    Friend Function RunHere(Of T)(job As Func(Of Task(Of T))) As T
+        Dim previous As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Dim context As New QueueContext()
+        Threading.SynchronizationContext.SetSynchronizationContext(context)
+        Try
+            Dim running As Task(Of T) = job()
+            While Not running.IsCompleted
+                Dim work As Action = Nothing
+                If context.Queue.TryTake(work, 50) Then work()
+            End While
+            Return running.Result
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(previous)
+        End Try
+    End Function
+
+    Private Class QueueContext
+        Inherits Threading.SynchronizationContext
+        Friend ReadOnly Queue As New Concurrent.BlockingCollection(Of Action)
+
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Queue.Add(Sub() d(state))
+        End Sub
+    End Class
+
     ''' <summary>Waits up to ten seconds for the server process to be gone.</summary>
     Friend Sub WaitStopped()
         For i As Integer = 1 To 50

@@ -32,6 +32,9 @@ Public Class WebhookTests
 
             Assert.EndsWith("(application/x-www-form-urlencoded): Hook Test: Back soon in 30s", receiver.StandardOutput.ReadLine())
             Assert.EndsWith("(application/json): {""content"":""Hook Test""}", receiver.StandardOutput.ReadLine())
+
+            Await modDiscord.SendDiscordEmbed(url, "Title", "Text", 255)
+            Assert.EndsWith("(application/json): {""embeds"":[{""title"":""Title"",""description"":""Text"",""color"":255}]}", receiver.StandardOutput.ReadLine())
             receiver.Kill()
         End Using
     End Function
