@@ -139,8 +139,6 @@ Public Class ShutdownTests
 
         Assert.True(Await modShutdown.BeginShutdownCounter(0, ""))
 
-        Console.WriteLine("CTX " & If(Threading.SynchronizationContext.Current Is Nothing, "null", Threading.SynchronizationContext.Current.GetType().Name))
-        Console.WriteLine(TestServer.ServerLog(folder))
         Assert.False(modServer.IsRunning())
         Assert.Contains("RCON command: Save", TestServer.ServerLog(folder))
     End Function
