@@ -11,7 +11,7 @@ Public Class FrmDebug
     Private Async Sub btnGatherInfo_Click(sender As Object, e As EventArgs) Handles btnGatherInfo.Click
         Try
             ' Grab output of ShowPlayers
-            Dim g = Await modRcon.getR("ShowPlayers")
+            Dim g = Await modRcon.SendCommand("ShowPlayers")
             ' Line feeds become CR LF so the multiline box shows the reply's line breaks.
             g = g.Replace(vbLf, vbNewLine)
             txtContent.Text = g

@@ -86,7 +86,7 @@ Module modPlayers
             For Each p As Player_ In playerList
                 p.IsOnline = False
             Next
-            tmp = Await getR("ShowPlayers")
+            tmp = Await SendCommand("ShowPlayers")
             ' Example: "name,playeruid,steamid" & vbLf & "Ann,12,7656" & vbLf splits into 3 parts.
             ' The header and the trailing empty part are dropped, and only Ann's row remains.
             Dim lst As List(Of String) = Split(tmp, vbLf).ToList

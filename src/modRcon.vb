@@ -30,7 +30,7 @@ Module modRcon
     Friend Async Function SaveServerState() As Task(Of String)
         Dim content As String
         Try
-            content = Await modRcon.getR("Save")
+            content = Await modRcon.SendCommand("Save")
             Return content
         Catch ex As Exception
             Return ""
@@ -41,7 +41,7 @@ Module modRcon
         ' Send a command and get the response
         Dim content As String
         Try
-            content = Await modRcon.getR("Info")
+            content = Await modRcon.SendCommand("Info")
             If content = "" Then Return content
 
             'Parse the response
@@ -56,7 +56,7 @@ Module modRcon
     Friend Async Function SendMessage(content As String) As Task(Of Boolean)
         Dim response As String
         Try
-            response = Await modRcon.getR("Broadcast " & content)
+            response = Await modRcon.SendCommand("Broadcast " & content)
             ' An empty reply counts as failure.
             If response = "" Then Return False
         Catch ex As Exception
@@ -69,7 +69,7 @@ Module modRcon
     Friend Async Function KickPlayer(userId As String) As Task(Of String)
         Dim response As String
         Try
-            response = Await modRcon.getR("KickPlayer " & userId)
+            response = Await modRcon.SendCommand("KickPlayer " & userId)
             Return response
         Catch ex As Exception
             Return ""
@@ -79,7 +79,7 @@ Module modRcon
     Friend Async Function BanPlayer(userId As String) As Task(Of String)
         Dim response As String
         Try
-            response = Await modRcon.getR("BanPlayer " & userId)
+            response = Await modRcon.SendCommand("BanPlayer " & userId)
             Return response
         Catch ex As Exception
             Return ""
@@ -91,7 +91,7 @@ Module modRcon
         ' Send a command and get the response
         Dim PlayersList As New List(Of Player_)
         Try
-            content = Await modRcon.getR("ShowPlayers")
+            content = Await modRcon.SendCommand("ShowPlayers")
 
             'Parse the response
             If content = "" Then
@@ -137,7 +137,7 @@ Module modRcon
                     RemoveCustomVar("seconds")
                     RemoveCustomVar("shutdown_message")
                     Await ProcessEventHooks("Server Manual Shutdown (No Message)")
-                    Return Await getR("DoExit")
+                    Return Await SendCommand("DoExit")
                 Catch ex As Exception
                     Return ""
                 End Try
@@ -148,7 +148,7 @@ Module modRcon
                 Await ProcessEventHooks("Server Manual Shutdown (Message)")
                 ' Seconds default to 1 when only a message is given, and spaces become
                 ' underscores, so ("", "Back soon") sends "Shutdown 1 Back_soon".
-                Return Await getR("Shutdown" & If(seconds <> "", " " & seconds, " 1") & If(message <> "", " " & message.Replace(" ", "_"), ""))
+                Return Await SendCommand("Shutdown" & If(seconds <> "", " " & seconds, " 1") & If(message <> "", " " & message.Replace(" ", "_"), ""))
             End If
         Catch ex As Exception
             Return ""
@@ -156,7 +156,7 @@ Module modRcon
 
     End Function
 
-    Friend Async Function getR(command As String) As Task(Of String)
+    Friend Async Function SendCommand(command As String) As Task(Of String)
         ' This always targets the loopback address. The password and the command are each quoted
         ' so that spaces stay inside one argument.
         Return Await ExecuteCommandAsync(".\rcon\rcon.exe", "-a 127.0.0.1:" & modServer.GSI.Settings.RconPort & " -p """ & EscapeArgument(modServer.GSI.Settings.AdminPassword) & """ """ & EscapeArgument(command) & """")
@@ -167,8 +167,8 @@ Module modRcon
         ' Backslashes before a quote are doubled and the quote is escaped, so a"b becomes a\"b and
         ' a\"b becomes a\\\"b.
         Dim escaped As String = Regex.Replace(value, "(\\*)""", "$1$1\""")
-        ' Trailing backslashes are doubled because getR adds a closing quote after this value; x\
-        ' becomes x\\ so that quote is not escaped.
+        ' Trailing backslashes are doubled because SendCommand adds a closing quote after this
+        ' value; x\ becomes x\\ so that quote is not escaped.
         Return Regex.Replace(escaped, "(\\+)$", "$1$1")
     End Function
 

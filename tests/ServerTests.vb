@@ -40,19 +40,19 @@ Public Class ServerJobsTests
     <Fact>
     Public Async Function KickDropsThePlayer() As Task
         Assert.Equal("Kicked: 77", (Await modRcon.KickPlayer("77")).Trim())
-        Assert.DoesNotContain("Carol", Await modRcon.getR("ShowPlayers"))
+        Assert.DoesNotContain("Carol", Await modRcon.SendCommand("ShowPlayers"))
     End Function
 
     <Fact>
     Public Async Function BanDropsThePlayerAndWritesTheBanlist() As Task
         Assert.Equal("Baned: 88", (Await modRcon.BanPlayer("88")).Trim())
-        Assert.DoesNotContain("Dave", Await modRcon.getR("ShowPlayers"))
+        Assert.DoesNotContain("Dave", Await modRcon.SendCommand("ShowPlayers"))
         Assert.Contains("88", File.ReadAllLines(Path.Combine(Server.Folder, "Pal/Saved/SaveGames/banlist.txt")))
     End Function
 
     <Fact>
     Public Async Function BroadcastArrivesWithQuotesAndBackslashesIntact() As Task
-        ' getR quotes the command for the rcon tool, escaping quotes and a trailing backslash.
+        ' SendCommand quotes the command for the rcon tool, escaping quotes and a trailing backslash.
         Assert.True(Await modRcon.SendMessage("say_""hi""_C:\"))
         Assert.Contains("RCON command: Broadcast say_""hi""_C:\" & vbLf, TestServer.ServerLog(Server.Folder))
     End Function

@@ -1,4 +1,4 @@
-' Stand-in for the rcon command-line client (rcon.exe) that modRcon.getR runs as
+' Stand-in for the rcon command-line client (rcon.exe) that modRcon.SendCommand runs as
 '   rcon.exe -a 127.0.0.1:<port> -p "<password>" "<command>"
 ' It sends the command over Source RCON with CoreRCON and writes the server's reply to standard
 ' output, ended by one line feed. When the server can't be reached or refuses the password it
