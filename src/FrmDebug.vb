@@ -11,10 +11,10 @@ Public Class FrmDebug
     Private Async Sub btnGatherInfo_Click(sender As Object, e As EventArgs) Handles btnGatherInfo.Click
         Try
             ' Grab output of ShowPlayers
-            Dim g = Await modRcon.SendCommand("ShowPlayers")
+            Dim response = Await modRcon.SendCommand("ShowPlayers")
             ' Line feeds become CR LF so the multiline box shows the reply's line breaks.
-            g = g.Replace(vbLf, vbNewLine)
-            txtContent.Text = g
+            response = response.Replace(vbLf, vbNewLine)
+            txtContent.Text = response
         Catch ex As Exception
             RadMessageBox.Show(Me, "Error performing debug task, placing exception information in content window.", "Debug Error", MessageBoxButtons.OK)
             txtContent.Text = ex.Message & vbNewLine & vbNewLine & ex.StackTrace

@@ -164,7 +164,7 @@ Public Class frmScheduler
     End Sub
     Private Sub AppointmentEditDialog_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim currentDialog As Telerik.WinControls.UI.Scheduler.Dialogs.EditAppointmentDialog = TryCast(sender, Telerik.WinControls.UI.Scheduler.Dialogs.EditAppointmentDialog)
-        Dim currentAdv As RadDropDownList = TryCast(currentDialog.Controls.Item("radDropDownListReminder"), RadDropDownList)
+        Dim reminderList As RadDropDownList = TryCast(currentDialog.Controls.Item("radDropDownListReminder"), RadDropDownList)
         Dim EventExists = calScheduledEvents.Appointments.Contains(currentDialog.Appointment)
         Dim ResourceList As RadCheckedDropDownList = TryCast(currentDialog.Controls.Item("checkedCmbResource"), RadCheckedDropDownList)
         ' Removing before adding means one check event fills in defaults only once when the dialog
@@ -204,7 +204,7 @@ Public Class frmScheduler
             StatusCombo.Visible = False
         End If
         ' This sets the hidden reminder list to its second entry every time the dialog is shown.
-        currentAdv.SelectedIndex = 1
+        reminderList.SelectedIndex = 1
     End Sub
     ''' <summary>
     ''' Handle changing the ruler range

@@ -70,7 +70,7 @@ Partial Class FrmServerSettings
         Me.lblFindSteamID = New System.Windows.Forms.Label()
         Me.chkEnableRCON = New Telerik.WinControls.UI.RadCheckBox()
         Me.RadLabel7 = New Telerik.WinControls.UI.RadLabel()
-        Me.txtQueryPort = New Telerik.WinControls.UI.RadTextBox()
+        Me.txtRconPort = New Telerik.WinControls.UI.RadTextBox()
         Me.RadLabel23 = New Telerik.WinControls.UI.RadLabel()
         Me.txtAdminPassword = New Telerik.WinControls.UI.RadTextBox()
         Me.btnToggleShowAdminPassword = New Telerik.WinControls.UI.RadButton()
@@ -177,7 +177,7 @@ Partial Class FrmServerSettings
         Me.RadLabel13 = New Telerik.WinControls.UI.RadLabel()
         Me.spnRestartHours = New Telerik.WinControls.UI.RadSpinEditor()
         Me.RadLabel15 = New Telerik.WinControls.UI.RadLabel()
-        Me.spnShutdownDelayMinutes = New Telerik.WinControls.UI.RadSpinEditor()
+        Me.spnShutdownDelaySeconds = New Telerik.WinControls.UI.RadSpinEditor()
         Me.RadLabel66 = New Telerik.WinControls.UI.RadLabel()
         Me.spnPALAQueryPlayerListInterval = New Telerik.WinControls.UI.RadSpinEditor()
         Me.chkAutoRestartOnStop = New Telerik.WinControls.UI.RadCheckBox()
@@ -231,7 +231,7 @@ Partial Class FrmServerSettings
         CType(Me.cmbPrimaryServerRegion, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkEnableRCON, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RadLabel7, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txtQueryPort, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRconPort, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RadLabel23, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtAdminPassword, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnToggleShowAdminPassword, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -339,7 +339,7 @@ Partial Class FrmServerSettings
         CType(Me.RadLabel13, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.spnRestartHours, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RadLabel15, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.spnShutdownDelayMinutes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.spnShutdownDelaySeconds, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RadLabel66, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.spnPALAQueryPlayerListInterval, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkAutoRestartOnStop, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -448,7 +448,7 @@ Partial Class FrmServerSettings
         '
         Me.pvpRCON.Controls.Add(Me.chkEnableRCON)
         Me.pvpRCON.Controls.Add(Me.RadLabel7)
-        Me.pvpRCON.Controls.Add(Me.txtQueryPort)
+        Me.pvpRCON.Controls.Add(Me.txtRconPort)
         Me.pvpRCON.Controls.Add(Me.RadLabel23)
         Me.pvpRCON.Controls.Add(Me.txtAdminPassword)
         Me.pvpRCON.Controls.Add(Me.btnToggleShowAdminPassword)
@@ -586,7 +586,7 @@ Partial Class FrmServerSettings
         Me.pvpPalaConfig.Controls.Add(Me.RadLabel13)
         Me.pvpPalaConfig.Controls.Add(Me.spnRestartHours)
         Me.pvpPalaConfig.Controls.Add(Me.RadLabel15)
-        Me.pvpPalaConfig.Controls.Add(Me.spnShutdownDelayMinutes)
+        Me.pvpPalaConfig.Controls.Add(Me.spnShutdownDelaySeconds)
         Me.pvpPalaConfig.Controls.Add(Me.RadLabel66)
         Me.pvpPalaConfig.Controls.Add(Me.spnPALAQueryPlayerListInterval)
         Me.pvpPalaConfig.Controls.Add(Me.chkAutoRestartOnStop)
@@ -804,12 +804,12 @@ Partial Class FrmServerSettings
         Me.RadLabel7.TabIndex = 21
         Me.RadLabel7.Text = "RCON Port"
         '
-        'txtQueryPort
+        'txtRconPort
         '
-        Me.txtQueryPort.Location = New System.Drawing.Point(215, 45)
-        Me.txtQueryPort.Name = "txtQueryPort"
-        Me.txtQueryPort.Size = New System.Drawing.Size(100, 24)
-        Me.txtQueryPort.TabIndex = 22
+        Me.txtRconPort.Location = New System.Drawing.Point(215, 45)
+        Me.txtRconPort.Name = "txtRconPort"
+        Me.txtRconPort.Size = New System.Drawing.Size(100, 24)
+        Me.txtRconPort.TabIndex = 22
         '
         'RadLabel23
         '
@@ -1728,13 +1728,13 @@ Partial Class FrmServerSettings
         Me.RadLabel15.TabIndex = 128
         Me.RadLabel15.Text = "Shutdown Delay (Seconds)"
         '
-        'spnShutdownDelayMinutes
+        'spnShutdownDelaySeconds
         '
-        Me.spnShutdownDelayMinutes.Location = New System.Drawing.Point(215, 75)
-        Me.spnShutdownDelayMinutes.Maximum = New Decimal(New Integer() {3600, 0, 0, 0})
-        Me.spnShutdownDelayMinutes.Name = "spnShutdownDelayMinutes"
-        Me.spnShutdownDelayMinutes.Size = New System.Drawing.Size(100, 24)
-        Me.spnShutdownDelayMinutes.TabIndex = 129
+        Me.spnShutdownDelaySeconds.Location = New System.Drawing.Point(215, 75)
+        Me.spnShutdownDelaySeconds.Maximum = New Decimal(New Integer() {3600, 0, 0, 0})
+        Me.spnShutdownDelaySeconds.Name = "spnShutdownDelaySeconds"
+        Me.spnShutdownDelaySeconds.Size = New System.Drawing.Size(100, 24)
+        Me.spnShutdownDelaySeconds.TabIndex = 129
         '
         'RadLabel66
         '
@@ -1949,7 +1949,7 @@ Partial Class FrmServerSettings
         CType(Me.cmbPrimaryServerRegion, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkEnableRCON, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RadLabel7, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txtQueryPort, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRconPort, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RadLabel23, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtAdminPassword, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnToggleShowAdminPassword, System.ComponentModel.ISupportInitialize).EndInit()
@@ -2058,7 +2058,7 @@ Partial Class FrmServerSettings
         CType(Me.RadLabel13, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.spnRestartHours, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RadLabel15, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.spnShutdownDelayMinutes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.spnShutdownDelaySeconds, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RadLabel66, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.spnPALAQueryPlayerListInterval, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkAutoRestartOnStop, System.ComponentModel.ISupportInitialize).EndInit()
@@ -2121,7 +2121,7 @@ Partial Class FrmServerSettings
     Friend WithEvents txtAdminPassword As Telerik.WinControls.UI.RadTextBox
     Friend WithEvents RadLabel16 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
-    Friend WithEvents txtQueryPort As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtRconPort As Telerik.WinControls.UI.RadTextBox
     Friend WithEvents spnMaxPlayers As Telerik.WinControls.UI.RadSpinEditor
     Friend WithEvents RadLabel24 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents spnMaxCoOpPlayers As Telerik.WinControls.UI.RadSpinEditor
@@ -2238,7 +2238,7 @@ Partial Class FrmServerSettings
     Friend WithEvents RadPanel1 As Telerik.WinControls.UI.RadPanel
     Friend WithEvents txtShutdownMessage As Telerik.WinControls.UI.RadTextBox
     Friend WithEvents RadLabel15 As Telerik.WinControls.UI.RadLabel
-    Friend WithEvents spnShutdownDelayMinutes As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents spnShutdownDelaySeconds As Telerik.WinControls.UI.RadSpinEditor
     Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents spnRestartHours As Telerik.WinControls.UI.RadSpinEditor
     Friend WithEvents chkKeepAlive As Telerik.WinControls.UI.RadCheckBox

@@ -5,7 +5,7 @@ Public Class FrmServerSettings
     ''' <summary>
     ''' This holds the result of the first ReadINIFile call when the form loads.
     ''' </summary>
-    Private SilentSave As Boolean = True
+    Private SettingsFileRead As Boolean = True
 
     Public Sub New()
         InitializeComponent()
@@ -21,7 +21,7 @@ Public Class FrmServerSettings
         PageStripItemLayout.BackColor = Color.FromArgb(58, 102, 150)
         ' The INI file must be read before DisplayConfig, which takes every value from
         ' modServer.GSI.Settings and modConfig.Config.
-        SilentSave = modServer.ReadINIFile("")
+        SettingsFileRead = modServer.ReadINIFile("")
         DisplayConfig()
     End Sub
 
@@ -32,7 +32,7 @@ Public Class FrmServerSettings
             'Server Settings
             chkKeepAlive.Checked = modConfig.Config.GameHost.KeepAlive
             spnRestartHours.Value = modConfig.Config.GameHost.RestartHours
-            spnShutdownDelayMinutes.Value = modConfig.Config.GameHost.ShutdownDelaySeconds
+            spnShutdownDelaySeconds.Value = modConfig.Config.GameHost.ShutdownDelaySeconds
             txtShutdownMessage.Text = modConfig.Config.GameHost.ShutdownMessage
             txtShutdownAbortMessage.Text = modConfig.Config.GameHost.ShutdownAbortMessage
             chkCommunityServer.Checked = modConfig.Config.GameHost.IsCommunityServer
@@ -69,7 +69,7 @@ Public Class FrmServerSettings
             cmbPrimaryDifficulty.Text = modServer.GSI.Settings.Difficulty
             cmbPrimaryServerRegion.Text = modServer.GSI.Settings.Region
             chkEnableRCON.Checked = modServer.GSI.Settings.RconEnabled
-            txtQueryPort.Text = modServer.GSI.Settings.RconPort
+            txtRconPort.Text = modServer.GSI.Settings.RconPort
             txtAdminPassword.Text = modServer.GSI.Settings.AdminPassword
             'Player Settings
             spnPlayerAttackDamageRate.Value = modServer.GSI.Settings.PlayerDamageRateAttack
@@ -173,7 +173,7 @@ Public Class FrmServerSettings
         'Server Settings
         modConfig.Config.GameHost.KeepAlive = chkKeepAlive.Checked
         modConfig.Config.GameHost.RestartHours = spnRestartHours.Value
-        modConfig.Config.GameHost.ShutdownDelaySeconds = spnShutdownDelayMinutes.Value
+        modConfig.Config.GameHost.ShutdownDelaySeconds = spnShutdownDelaySeconds.Value
         modConfig.Config.GameHost.ShutdownMessage = txtShutdownMessage.Text
         modConfig.Config.GameHost.ShutdownAbortMessage = txtShutdownAbortMessage.Text
         modConfig.Config.GameHost.IsCommunityServer = chkCommunityServer.Checked
@@ -203,7 +203,7 @@ Public Class FrmServerSettings
         modServer.GSI.Settings.ServerDescription = txtServerDescription.Text
         modServer.GSI.Settings.Region = cmbPrimaryServerRegion.Text
         modServer.GSI.Settings.RconEnabled = chkEnableRCON.Checked
-        modServer.GSI.Settings.RconPort = txtQueryPort.Text
+        modServer.GSI.Settings.RconPort = txtRconPort.Text
         modServer.GSI.Settings.AdminPassword = txtAdminPassword.Text
         'Player Settings
         modServer.GSI.Settings.PlayerDamageRateAttack = spnPlayerAttackDamageRate.Value

@@ -99,17 +99,17 @@ Module modDiscord
 
     Public Async Function SendDiscordEmbed(webhookUrl As String, title As String, description As String, color As Integer) As Task
         Using webClient As New WebClient()
-            Dim nvc1 As New Dictionary(Of String, Object)
-            nvc1.Add("title", title)
-            nvc1.Add("description", description)
-            nvc1.Add("color", color)
+            Dim embed As New Dictionary(Of String, Object)
+            embed.Add("title", title)
+            embed.Add("description", description)
+            embed.Add("color", color)
 
-            Dim nvc2 As New Dictionary(Of String, Object)
-            nvc2.Add("embeds", New List(Of Dictionary(Of String, Object)) From {nvc1})
+            Dim payload As New Dictionary(Of String, Object)
+            payload.Add("embeds", New List(Of Dictionary(Of String, Object)) From {embed})
 
             ' Posted as a JSON body, like the embed hooks in SendPostRequest.
             webClient.Headers.Add("Content-Type", "application/json")
-            Dim response_ As Byte() = Await webClient.UploadDataTaskAsync(webhookUrl, "POST", Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(nvc2)))
+            Dim response_ As Byte() = Await webClient.UploadDataTaskAsync(webhookUrl, "POST", Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(payload)))
             Dim result As String = Encoding.UTF8.GetString(response_)
         End Using
     End Function

@@ -109,12 +109,12 @@ Module modRcon
                     If line = "" Then Continue For
                     ' A row with fewer than three fields throws, which marks the status bar down
                     ' and returns the players parsed so far.
-                    Dim Player As String() = line.Split(","c)
+                    Dim lineParts As String() = line.Split(","c)
                     Dim newPlayer As New Player_
 
-                    newPlayer.Name = Player(0)
-                    newPlayer.UserId = Player(1)
-                    newPlayer.SteamId = Player(2)
+                    newPlayer.Name = lineParts(0)
+                    newPlayer.UserId = lineParts(1)
+                    newPlayer.SteamId = lineParts(2)
 
                     PlayersList.Add(newPlayer)
                 Next

@@ -496,8 +496,8 @@ Module modServer
 
             If IO.File.Exists(GSI.ConfigFilePathFull) Then
                 'Grab the top few lines from the original config and put them back in top of the new file
-                Dim invalidCharacters As String() = IO.File.ReadAllLines(GSI.ConfigFilePathFull)
-                For Each line As String In invalidCharacters
+                Dim existingLines As String() = IO.File.ReadAllLines(GSI.ConfigFilePathFull)
+                For Each line As String In existingLines
                     ' Lines starting with "//" but not "///" are kept ahead of the settings and
                     ' are joined into the OptionSettings list the same way as the settings.
                     If line.StartsWith("//") And Not line.StartsWith("///") Then

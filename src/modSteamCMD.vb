@@ -57,13 +57,13 @@ Module modSteamCMD
             Return False
         End If
 
-        Dim _MSIexecProc As ProcessStartInfo = New ProcessStartInfo()
-        _MSIexecProc.Arguments = "+quit"
-        _MSIexecProc.WorkingDirectory = installFolder
-        _MSIexecProc.FileName = installFolder & "\steamcmd.exe"
+        Dim steamCmdStartInfo As ProcessStartInfo = New ProcessStartInfo()
+        steamCmdStartInfo.Arguments = "+quit"
+        steamCmdStartInfo.WorkingDirectory = installFolder
+        steamCmdStartInfo.FileName = installFolder & "\steamcmd.exe"
         ' "+quit" makes it run once and exit. It is not waited on, so True means it was started,
         ' not that it finished.
-        Process.Start(_MSIexecProc)
+        Process.Start(steamCmdStartInfo)
 
         Return True
     End Function

@@ -28,12 +28,12 @@ Module scheduled_events
         Dim importer As ISchedulerImporter = New SchedulerICalendarImporter2(scheduler.Resources)
 
         Try
-            Dim exportPath As String = GetAppDataFolder() & "\" & fileName
+            Dim importPath As String = GetAppDataFolder() & "\" & fileName
             ' Existing appointments are cleared only when a file exists, so a missing file keeps
             ' the current calendar.
-            If File.Exists(exportPath) Then
+            If File.Exists(importPath) Then
                 scheduler.Appointments.Clear()
-                Using stream = File.OpenRead(exportPath)
+                Using stream = File.OpenRead(importPath)
                     scheduler.Import(stream, importer)
                 End Using
             End If
