@@ -112,18 +112,14 @@ Module Backup
     End Function
 
     Friend Async Function Start() As Task(Of Boolean)
-        Dim dResults As New Dictionary(Of String, String)
-        Dim success = True
-        ' Removing the colons gives "yyyyMMddHHmmss", a 14-digit stamp with no underscore, which
-        ' old-backup pruning reads back as the last "_" part of the name.
-        Dim runTime As String = DateTime.Now.ToString("yyyyMMddHH:mm:ss".Replace(":", ""))
+        ' The stamp has 14 digits and no underscore, so old-backup pruning reads it back as the
+        ' last "_" part of the name.
+        Dim runTime As String = DateTime.Now.ToString("yyyyMMddHHmmss")
         Dim worldFolderSuccess = False
 
         ' Check output folder
         If Config.Backup.OutputPath = "" Or Not IO.Directory.Exists(Config.Backup.OutputPath) Then
             GameLog("Unable to begin backup, invalid 'Destination Folder'.", False, Nothing)
-            dResults.Add("success", False)
-            dResults.Add("error_message", "Unable to begin backup, invalid 'Destination Folder'.")
             Return False
         End If
 
@@ -155,11 +151,8 @@ Module Backup
                 LogException(ex)
             End Try
         Catch ex As Exception
-            Dim backupSuccess As Exception = ex
-            GameLog($"Error during server backup of config files: {backupSuccess.Message}", False, Nothing)
-            LogException(backupSuccess)
-            dResults.Add("success", False)
-            dResults.Add("error_message", backupSuccess.Message)
+            GameLog($"Error during server backup of config files: {ex.Message}", False, Nothing)
+            LogException(ex)
             Return False
         End Try
 

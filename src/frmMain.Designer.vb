@@ -78,7 +78,7 @@ Partial Class frmMain
     End Sub
 
     Private Sub mnuLogsGameServerLogs_Click(sender As Object, e As EventArgs) Handles mnuLogsGameServerLogs.Click
-        If modConfig.Config.GameHost.HostType = 0 Then
+        If modConfig.Config.GameHost.HostType = hostType.Local Then
             Process.Start(modConfig.Config.InstallFolder & "\Pal\Saved\logs")
         Else
             My.Forms.frmRemoteLogViewer.ShowDialog()

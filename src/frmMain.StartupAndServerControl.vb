@@ -143,10 +143,6 @@ Partial Public Class frmMain
 
     Private Async Sub RadButton1_Click(sender As Object, e As EventArgs) Handles RadButton1.Click
         modPlayers.GetPlayers()
-
-        Dim usercount = 1
-        Dim playercount As Integer = 1
-
     End Sub
 
     Private Async Sub tmrKeepAlive_Tick(sender As Object, e As EventArgs) Handles tmrKeepAlive.Tick
@@ -155,11 +151,10 @@ Partial Public Class frmMain
 
             ' The restart is due once LastRestartTime plus RestartHours has passed, so a restart
             ' at 06:00 with 6 hours is due after 12:00.
-            Dim ShutdownTime As DateTime = LastRestartTime
-            ShutdownTime = ShutdownTime.AddHours(Config.GameHost.RestartHours)
+            Dim ShutdownTime As DateTime = LastRestartTime.AddHours(Config.GameHost.RestartHours)
 
             If DateTime.Compare(ShutdownTime, Now) < 0 Then
-                Dim Result = Await ProcessEventHooks("Server Automated Restart")
+                Await ProcessEventHooks("Server Automated Restart")
 
                 Await BeginShutdownCounter(Config.GameHost.ShutdownDelaySeconds, Config.GameHost.ShutdownMessage, False)
 
@@ -175,7 +170,7 @@ Partial Public Class frmMain
                     modServer.Start()
                 End If
             ElseIf Config.GameHost.KeepAlive = True Then
-                Dim Result = Await ProcessEventHooks("Server Not Running")
+                Await ProcessEventHooks("Server Not Running")
 
                 'keepalive restart
                 modServer.Start()

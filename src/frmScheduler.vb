@@ -22,23 +22,21 @@ Public Class frmScheduler
         For Each item In ActionsList
             Dim foundResource = False
             For Each resource In resources
-                Dim resourceName As String = resource.Name
                 ' The comparison ignores case, so an imported "start server" counts as "Start
                 ' Server" and is not added again.
-                If resourceName.ToUpper = item.ToUpper Then
+                If resource.Name.ToUpper = item.ToUpper Then
                     foundResource = True
                 End If
             Next
             If foundResource = False Then
                 ' The action name serves as both the resource id and the display name.
-                Dim NewRes As Resource = New Resource(item, item)
-                calScheduledEvents.Resources.Add(NewRes)
+                calScheduledEvents.Resources.Add(New Resource(item, item))
             End If
         Next
 
         ' This cast works only while the active view is day-based. The week view set above keeps
         ' it valid on load.
-        Dim ruler As RulerPrimitive = TryCast(TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler, RulerPrimitive)
+        Dim ruler As RulerPrimitive = TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler
         ' "hh" is the 12-hour hour and "mm" is minutes, so 14:30 shows as 02 and 30 on the ruler.
         ruler.FormatStrings = New RulerFormatStrings("hh", "mm", "hh", "mm")
     End Sub
@@ -165,7 +163,6 @@ Public Class frmScheduler
     Private Sub AppointmentEditDialog_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim currentDialog As Telerik.WinControls.UI.Scheduler.Dialogs.EditAppointmentDialog = TryCast(sender, Telerik.WinControls.UI.Scheduler.Dialogs.EditAppointmentDialog)
         Dim reminderList As RadDropDownList = TryCast(currentDialog.Controls.Item("radDropDownListReminder"), RadDropDownList)
-        Dim EventExists = calScheduledEvents.Appointments.Contains(currentDialog.Appointment)
         Dim ResourceList As RadCheckedDropDownList = TryCast(currentDialog.Controls.Item("checkedCmbResource"), RadCheckedDropDownList)
         ' Removing before adding means one check event fills in defaults only once when the dialog
         ' reopens.
@@ -214,7 +211,7 @@ Public Class frmScheduler
     ''' <remarks></remarks>
     Private Sub schNavEvents_WeekViewClick(sender As Object, e As EventArgs) Handles schNavEvents.WeekViewClick
         ' The week view reapplies the format set on load.
-        Dim ruler As RulerPrimitive = TryCast(TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler, RulerPrimitive)
+        Dim ruler As RulerPrimitive = TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler
         ruler.FormatStrings = New RulerFormatStrings("hh", "mm", "hh", "mm")
     End Sub
     ''' <summary>
@@ -225,7 +222,7 @@ Public Class frmScheduler
     ''' <remarks></remarks>
     Private Sub schNavEvents_DayViewClick(sender As Object, e As EventArgs) Handles schNavEvents.DayViewClick
         ' The day view reapplies the same format as the week view and load.
-        Dim ruler As RulerPrimitive = TryCast(TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler, RulerPrimitive)
+        Dim ruler As RulerPrimitive = TryCast(calScheduledEvents.SchedulerElement.ViewElement, SchedulerDayViewElement).DataAreaElement.Ruler
         ruler.FormatStrings = New RulerFormatStrings("hh", "mm", "hh", "mm")
     End Sub
 End Class

@@ -109,8 +109,7 @@ Module modDiscord
 
             ' Posted as a JSON body, like the embed hooks in SendPostRequest.
             webClient.Headers.Add("Content-Type", "application/json")
-            Dim response_ As Byte() = Await webClient.UploadDataTaskAsync(webhookUrl, "POST", Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(payload)))
-            Dim result As String = Encoding.UTF8.GetString(response_)
+            Await webClient.UploadDataTaskAsync(webhookUrl, "POST", Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(payload)))
         End Using
     End Function
 
@@ -142,8 +141,6 @@ Module modDiscord
             ' it must still be valid JSON.
             If hook.IsEmbed Then
                 Using client As New WebClient()
-                    Dim nvc1 As New NameValueCollection
-
                     ' Add headers for JSON content type
                     client.Headers.Add("Content-Type", "application/json")
 
@@ -151,8 +148,7 @@ Module modDiscord
                     Dim jsonPayload As Byte() = Encoding.UTF8.GetBytes(hook.Content)
 
                     ' Upload the hook content as JSON data
-                    Dim response_ As Byte() = client.UploadData(hook.WebHookURL, "POST", jsonPayload)
-                    Dim responseString As String = Encoding.UTF8.GetString(response_)
+                    client.UploadData(hook.WebHookURL, "POST", jsonPayload)
                 End Using
 
             Else
@@ -160,8 +156,7 @@ Module modDiscord
                     Dim nvc1 As New NameValueCollection
                     ' Plain messages are posted as a form field named "content".
                     nvc1.Add("content", hook.Content)
-                    Dim response_ As Byte() = client.UploadValues(hook.WebHookURL, "POST", nvc1)
-                    Dim responseString As String = Encoding.UTF8.GetString(response_)
+                    client.UploadValues(hook.WebHookURL, "POST", nvc1)
                 End Using
             End If
 
@@ -183,10 +178,7 @@ Module modDiscord
             GameLog($"Error getting event hooks: {ex.Message}", False, Nothing)
         End Try
 
-        ' Initialize a list to store the parsed hooks
-        Dim sideRailsToSend As New List(Of DiscordHook_)(HooksToSend.Count)
-
-        ' Step 1: Parse the content of each enabled hook
+        ' Parse the content of each enabled hook
         For Each event_ As DiscordHook_ In HooksToSend
             If Not event_.Enabled Then Continue For
 
@@ -202,10 +194,7 @@ Module modDiscord
                         .IsEmbed = event_.IsEmbed
                     }
 
-                ' Add the parsed hook to the list
-                sideRailsToSend.Add(parsedHook)
-
-                ' Step 2: Send the parsed hook
+                ' Send the parsed hook
                 ' Hooks are sent one after another; one failure does not stop the rest.
                 Await modDiscord.SendPostRequest(parsedHook)
             Catch ex As Exception
@@ -227,7 +216,7 @@ Module modDiscord
             GameLog($"Error getting event hooks: {ex.Message}", False, Nothing)
         End Try
 
-        ' Step 2: Send all matching hooks asynchronously
+        ' Send all matching hooks asynchronously
         For Each event_ As DiscordHook_ In HooksToSend
             If Not event_.Enabled Then Continue For
             Try

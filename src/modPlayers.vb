@@ -20,8 +20,7 @@ Module modPlayers
         Try
             ' Nothing is written while GSI.Players is Nothing, and the call returns False.
             If IsNothing(GSI.Players) Then Return False
-            Dim tmp As String = JsonConvert.SerializeObject(playerList)
-            File.WriteAllText(playerFilePath, tmp)
+            File.WriteAllText(playerFilePath, JsonConvert.SerializeObject(playerList))
         Catch ex As Exception
             Debug.WriteLine("Error saving player list! Error: " & ex.Message)
             Return False
@@ -37,10 +36,9 @@ Module modPlayers
             If Not File.Exists(playerFilePath) Then
                 Return playerList
             End If
-            Dim tmp As String = File.ReadAllText(playerFilePath)
             ' This replaces the list object. If the file holds "null", the loop below throws, and
             ' Nothing is returned.
-            playerList = JsonConvert.DeserializeObject(Of List(Of Player_))(tmp)
+            playerList = JsonConvert.DeserializeObject(Of List(Of Player_))(File.ReadAllText(playerFilePath))
             For Each plr As Player_ In playerList
                 ' Saved entries always start offline, because online status only comes from the
                 ' console refresh.
@@ -80,16 +78,14 @@ Module modPlayers
     End Function
 
     Friend Async Function GetPlayers() As Task(Of List(Of Player_))
-        Dim tmp As String
         Try
             ' Everyone starts offline, so players missing from this response stay offline.
             For Each p As Player_ In playerList
                 p.IsOnline = False
             Next
-            tmp = Await SendCommand("ShowPlayers")
             ' Example: "name,playeruid,steamid" & vbLf & "Ann,12,7656" & vbLf splits into 3 parts.
             ' The header and the trailing empty part are dropped, and only Ann's row remains.
-            Dim lst As List(Of String) = Split(tmp, vbLf).ToList
+            Dim lst As List(Of String) = Split(Await SendCommand("ShowPlayers"), vbLf).ToList
             If lst.Count > 2 Then
                 lst.RemoveAt(0)
                 lst.RemoveAt(lst.Count - 1)

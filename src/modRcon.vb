@@ -14,7 +14,7 @@ Module modRcon
             'Connect to the game server
             Await rconClient.ConnectAsync()
             'Send a command and get the response
-            Dim response As String = Await rconClient.SendCommandAsync("info")
+            Await rconClient.SendCommandAsync("info")
 
             'We can also have CoreRCON parse commands for us.
             Dim serverStatus As Status = Await rconClient.SendCommandAsync(Of Status)("info")
@@ -28,10 +28,8 @@ Module modRcon
     End Sub
 
     Friend Async Function SaveServerState() As Task(Of String)
-        Dim content As String
         Try
-            content = Await modRcon.SendCommand("Save")
-            Return content
+            Return Await modRcon.SendCommand("Save")
         Catch ex As Exception
             Return ""
         End Try
@@ -67,20 +65,16 @@ Module modRcon
     End Function
 
     Friend Async Function KickPlayer(userId As String) As Task(Of String)
-        Dim response As String
         Try
-            response = Await modRcon.SendCommand("KickPlayer " & userId)
-            Return response
+            Return Await modRcon.SendCommand("KickPlayer " & userId)
         Catch ex As Exception
             Return ""
         End Try
     End Function
 
     Friend Async Function BanPlayer(userId As String) As Task(Of String)
-        Dim response As String
         Try
-            response = Await modRcon.SendCommand("BanPlayer " & userId)
-            Return response
+            Return Await modRcon.SendCommand("BanPlayer " & userId)
         Catch ex As Exception
             Return ""
         End Try

@@ -99,13 +99,12 @@ Module scheduled_events
     Private Async Function ProcessEventCommands(params As Dictionary(Of String, String)) As Task(Of Boolean)
         For Each param As KeyValuePair(Of String, String) In params
             ' Only SAY and DHOOK act, in any letter case. Other keys are ignored here.
-            Dim strParam As String = param.Key.ToUpper
-            Select Case strParam
+            Select Case param.Key.ToUpper
                 Case "SAY"
                     ' Spaces become underscores before the message is sent.
-                    Await SendMessage(param.Value.ToString.Replace(" ", "_"))
+                    Await SendMessage(param.Value.Replace(" ", "_"))
                 Case "DHOOK"
-                    Dim res = Await ProcessEventHooks(param.Value)
+                    Await ProcessEventHooks(param.Value)
             End Select
         Next
     End Function
@@ -114,8 +113,7 @@ Module scheduled_events
         ' Appointments without a resource do nothing. The resource key chooses the action, in any
         ' letter case.
         If IsNothing(apt.ResourceId) Then Exit Sub
-        Dim sCommand As String = apt.ResourceId.KeyValue.ToString.ToUpper
-        Select Case sCommand
+        Select Case apt.ResourceId.KeyValue.ToString.ToUpper
             Case "STOP SERVER"
                 Dim params = GetEventParams(apt.Description)
                 ' Without a SECONDS line the server is saved and stopped with no countdown.
