@@ -88,10 +88,7 @@ Public Class ServerJobsTests
 
         ' Polled without Await: the main form put a Windows Forms context on this thread, and
         ' nothing pumps its messages here.
-        For i As Integer = 1 To 50
-            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast event_says_hi") Then Exit For
-            Threading.Thread.Sleep(200)
-        Next
+        TestServer.WaitForServerLog(Server.Folder, "RCON command: Broadcast event_says_hi")
         Assert.Contains("RCON command: Broadcast event_says_hi", TestServer.ServerLog(Server.Folder))
 
         ' Under a culture whose short date holds ". ", such as 2026. 12. 15. 23:40.
@@ -104,10 +101,7 @@ Public Class ServerJobsTests
         Finally
             Globalization.CultureInfo.CurrentCulture = culture
         End Try
-        For i As Integer = 1 To 50
-            If TestServer.ServerLog(Server.Folder).Contains("RCON command: Broadcast dotted_date") Then Return
-            Threading.Thread.Sleep(200)
-        Next
+        TestServer.WaitForServerLog(Server.Folder, "RCON command: Broadcast dotted_date")
         Assert.Contains("RCON command: Broadcast dotted_date", TestServer.ServerLog(Server.Folder))
     End Sub
 
@@ -172,11 +166,8 @@ Public Class ShutdownTests
         Dim stopped As Boolean = False
         Try
             scheduled_events.CheckForEvent()
-            For i As Integer = 1 To 50
-                stopped = Not modServer.IsRunning()
-                If stopped Then Exit For
-                Threading.Thread.Sleep(200)
-            Next
+            TestServer.WaitStopped()
+            stopped = Not modServer.IsRunning()
         Finally
             System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = True
             Global.PAL_Admin.My.MyProject.Forms.frmMain.SEvents.Appointments.Clear()

@@ -100,6 +100,14 @@ Friend Module TestServer
         End Sub
     End Class
 
+    ''' <summary>Waits up to ten seconds for the server log to hold the text.</summary>
+    Friend Sub WaitForServerLog(folder As String, text As String)
+        For i As Integer = 1 To 50
+            If ServerLog(folder).Contains(text) Then Return
+            Threading.Thread.Sleep(200)
+        Next
+    End Sub
+
     ''' <summary>Waits up to ten seconds for the server process to be gone.</summary>
     Friend Sub WaitStopped()
         For i As Integer = 1 To 50
