@@ -4,7 +4,7 @@ Public Class FrmShutdown
 
     Private Sub btnShutdown_Click(sender As Object, e As EventArgs) Handles btnShutdown.Click
         ManualStop = True
-        modShutdown.BeginShutdownCounter(spnShutdownTimer.Value, txtShutdownReason.Text, chkFinal10Seconds.Checked)
+        modShutdown.BeginShutdownCounter(spnShutdownTimer.Value, txtShutdownReason.Text, chkFinal10Seconds.Checked, txtShutdownAbortMessage.Text)
         Me.Close()
     End Sub
 

@@ -7,9 +7,13 @@ Module modShutdown
 
     ''' <summary>
     ''' Returns True only after saving and stopping; False on abort or any exception. Zero or
-    ''' negative seconds skips straight to saving and stopping.
+    ''' negative seconds skips straight to saving and stopping. An abort broadcasts abortMessage,
+    ''' or the saved ShutdownAbortMessage when none is given.
     ''' </summary>
-    Friend Async Function BeginShutdownCounter(shutdownSeconds As Integer, shutdownMessage As String, Optional Final10Seconds As Boolean = False) As Task(Of Boolean)
+    Friend Async Function BeginShutdownCounter(shutdownSeconds As Integer, shutdownMessage As String, Optional Final10Seconds As Boolean = False, Optional abortMessage As String = Nothing) As Task(Of Boolean)
+
+        ' Cleared so a cancel pressed while no countdown ran does not cancel this one.
+        AbortShutdown = False
 
         Try
 
@@ -49,11 +53,8 @@ Module modShutdown
                     ' Checked after each delay, so an abort takes effect within about a second.
                     If AbortShutdown = True Then
 
-                        ' Cleared so the next countdown is not cancelled at once.
-                        AbortShutdown = False
-
                         Await ProcessEventHooks("Server Shutdown Aborted")
-                        Await SendMessage(broadcastmessage)
+                        Await SendMessage(If(abortMessage, Config.GameHost.ShutdownAbortMessage))
 
                         Return False
 

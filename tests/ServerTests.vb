@@ -127,11 +127,25 @@ End Class
 Public Class ShutdownTests
 
     <Fact>
-    Public Async Function StartBringsTheServerUpAndAZeroSecondCountdownSavesAndStopsIt() As Task
+    Public Async Function StartBringsTheServerUpAndACountdownBroadcastsTheAbortMessageOnCancelAndRunsPastAnEarlierCancel() As Task
         Dim folder As String = Await TestServer.NewInstall()
         Await TestServer.StartServer()
 
-        Assert.True(Await modShutdown.BeginShutdownCounter(0, ""))
+        ' Cancelled while counting: the given abort message, else the saved one, and the server stays up.
+        Dim countdown As Task(Of Boolean) = modShutdown.BeginShutdownCounter(3, "Down in {seconds}", False, "From the window")
+        modShutdown.AbortShutdown = True
+        Assert.False(Await countdown)
+        modConfig.Config.GameHost.ShutdownAbortMessage = "From the settings"
+        countdown = modShutdown.BeginShutdownCounter(3, "Down in {seconds}")
+        modShutdown.AbortShutdown = True
+        Assert.False(Await countdown)
+        Assert.True(modServer.IsRunning())
+        Assert.Contains("RCON command: Broadcast From the window" & vbLf, TestServer.ServerLog(folder))
+        Assert.Contains("RCON command: Broadcast From the settings" & vbLf, TestServer.ServerLog(folder))
+
+        ' A cancel pressed while no countdown ran.
+        modShutdown.AbortShutdown = True
+        Assert.True(Await modShutdown.BeginShutdownCounter(2, ""))
 
         Assert.False(modServer.IsRunning())
         Assert.Contains("RCON command: Save", TestServer.ServerLog(folder))
